@@ -1,0 +1,50 @@
+Partial Class frmmain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Tabstriplinephase As System.Windows.Forms.TabPage
+    Friend WithEvents txtstripphaseend As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtstripphasestart As System.Windows.Forms.TextBox
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label190 As System.Windows.Forms.Label
+    Friend WithEvents txtstripphaselengthdiff As System.Windows.Forms.TextBox
+    Friend WithEvents Label191 As System.Windows.Forms.Label
+    Friend WithEvents Label192 As System.Windows.Forms.Label
+    Friend WithEvents TreeView4 As System.Windows.Forms.TreeView
+    Friend WithEvents Label193 As System.Windows.Forms.Label
+    Friend WithEvents Label194 As System.Windows.Forms.Label
+    Friend WithEvents Label195 As System.Windows.Forms.Label
+    Friend WithEvents TreeView5 As System.Windows.Forms.TreeView
+    Friend WithEvents Label196 As System.Windows.Forms.Label
+    Friend WithEvents TreeView6 As System.Windows.Forms.TreeView
+    Friend WithEvents cmdconvertstriplinephase As System.Windows.Forms.Button
+    Friend WithEvents cmdclosestripphase As System.Windows.Forms.Button
+    Friend WithEvents txtstripphaseoutput As System.Windows.Forms.TextBox
+    Friend WithEvents txtstripphaseimpedreference As System.Windows.Forms.TextBox
+    Friend WithEvents Label197 As System.Windows.Forms.Label
+    Friend WithEvents txtstripphasethickness As System.Windows.Forms.TextBox
+    Friend WithEvents txtstripphasecopper As System.Windows.Forms.TextBox
+    Friend WithEvents Label199 As System.Windows.Forms.Label
+    Friend WithEvents Label200 As System.Windows.Forms.Label
+    Friend WithEvents txtstriphasecondwidth As System.Windows.Forms.TextBox
+    Friend WithEvents txtstripphasedf As System.Windows.Forms.TextBox
+    Friend WithEvents txtstripphasedk As System.Windows.Forms.TextBox
+    Friend WithEvents Label201 As System.Windows.Forms.Label
+    Friend WithEvents Label202 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents txtphaselengthroughness As System.Windows.Forms.TextBox
+    Friend WithEvents Label203 As System.Windows.Forms.Label
+    Friend WithEvents txtstripphaseroughness As System.Windows.Forms.TextBox
+    Friend WithEvents Label204 As System.Windows.Forms.Label
+    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents Label206 As System.Windows.Forms.Label
+    Friend WithEvents Label209 As System.Windows.Forms.Label
+    Friend WithEvents Label208 As System.Windows.Forms.Label
+    Friend WithEvents Label207 As System.Windows.Forms.Label
+    Friend WithEvents Label210 As System.Windows.Forms.Label
+    Friend WithEvents Label198 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents optstriplinewavelength As System.Windows.Forms.RadioButton
+    Friend WithEvents optstriplinephaselength As System.Windows.Forms.RadioButton
+    Friend WithEvents optmicrophasegroupdelay As System.Windows.Forms.RadioButton
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmmain
+    Inherits System.Windows.Forms.Form
+
+End Class
