@@ -77,7 +77,7 @@ Partial Public Class frmmain
                 If txtmaterial.Text = "Unknown" Then
                     rms = txtroughness.Text
                 Else
-                    rms = materiallist.Item(materialindex).roughness(cbocopper.SelectedIndex)
+                    rms = materiallist(materialindex).roughness(cbocopper.SelectedIndex)
                 End If
                 If txtlength.Text = "" Or txtlength.Text <= 0 Then
                     MsgBox("You need to enter a circuit length number that is greater than 0")

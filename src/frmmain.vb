@@ -310,7 +310,6 @@ Partial Public Class frmmain
     Public Q0 As Double
     Public Qd As Double
     Public Qc As Double
-    Public acw As Double
     Public thermalcond As Double
     Public WattsRF As Double
     Public RFdToverkW As Double

@@ -6,6 +6,15 @@ Public MustInherit Class graphicsitem
     Public isfilled As Boolean
     Public rectangle As Rectangle
     Public MustOverride Sub draw(ByVal graphics As Graphics)
+
+    ''' <summary>
+    ''' Sets the color, the fill and a size by size rectangle centred on x, y.
+    ''' </summary>
+    Public Sub setpoint(ByVal x As Integer, ByVal y As Integer, ByVal size As Integer, ByVal colorpass As Color, ByVal filled As Boolean)
+        color = colorpass
+        isfilled = filled
+        rectangle = New Rectangle(x - size \ 2, y - size \ 2, size, size)
+    End Sub
 End Class
 
 Public Class graphicscircle
