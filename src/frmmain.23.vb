@@ -129,7 +129,7 @@ Partial Public Class frmmain
     End Sub
 
     Private Sub grpregistration_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grpregistration.Enter
-        cmdregistrationok.Enabled = False
+        cmdregistrationok.Enabled = txtfirstname.Text <> "" AndAlso txtlastname.Text <> "" AndAlso txtcompanyname.Text <> ""
     End Sub
 
     Private Sub txtfirstname_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtfirstname.TextChanged

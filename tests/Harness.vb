@@ -1,0 +1,81 @@
+' Test helper: one UI thread hosts the program's form; a timer on it closes each modal message
+' box, records its text and answers it from Answers (OK when empty).
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module UI
+    Public Messages As New List(Of String)
+    Public Answers As New Queue(Of DialogResult)
+    Private host As Control
+    Private closer As Windows.Forms.Timer
+
+    Private Sub StartThread()
+        If host IsNot Nothing Then Return
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                host = New Control()
+                                host.CreateControl()
+                                closer = New Windows.Forms.Timer With {.Interval = 50}
+                                AddHandler closer.Tick, AddressOf CloseModal
+                                closer.Start()
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        ready.WaitOne()
+    End Sub
+
+    Private Sub CloseModal(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Modal AndAlso f.Visible Then
+                Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Runs action on the UI thread; its exception is thrown here.</summary>
+    Public Sub Run(action As Action)
+        StartThread()
+        Dim err As ExceptionDispatchInfo = Nothing
+        host.Invoke(New MethodInvoker(Sub()
+                                          Try
+                                              action()
+                                          Catch ex As Exception
+                                              err = ExceptionDispatchInfo.Capture(ex)
+                                          End Try
+                                      End Sub))
+        If err IsNot Nothing Then err.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Starts the program's main form afresh, as My.Application does, in a new working directory
+    ''' holding license.txt as registration writes it (or none), and runs action on it.
+    ''' </summary>
+    Public Sub Program(action As Action(Of frmmain), Optional registered As Boolean = True)
+        Run(Sub()
+                Dim dir = Path.Combine(Path.GetTempPath(), "mwtest-" & Guid.NewGuid().ToString("N"))
+                Directory.CreateDirectory(dir)
+                Environment.CurrentDirectory = dir
+                If registered Then
+                    Using w As New StreamWriter("./license.txt")
+                        w.WriteLine("")
+                    End Using
+                End If
+                Messages.Clear()
+                Answers.Clear()
+                WindowsApplication1.My.MyProject.Forms.frmmain = Nothing
+                Dim f = WindowsApplication1.My.MyProject.Forms.frmmain
+                f.Show()
+                Application.DoEvents()
+                action(f)
+            End Sub)
+    End Sub
+End Module
