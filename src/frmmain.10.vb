@@ -97,8 +97,8 @@ Partial Public Class frmmain
             q = 0.5 * (ellipticfunction(k1, 10) / ellipticfunction(n, 10)) * (ellipticfunction(m, 10) / ellipticfunction(k0, 10))
             alphad = pi / (c / freq) * (dk / Math.Sqrt(dkeff)) * q * df
 
-            ' 8.686 converts nepers to decibels.
-            alphad = alphad * 8.686
+            ' 8.686 converts nepers to decibels, and 39.37 per metre to per inch.
+            alphad = alphad * 8.686 / 39.37
 
             '    conductor loss
 

@@ -165,13 +165,14 @@ Partial Public Class frmmain
                             temp = vp * 39.37
                             summary = summary & "       or " & temp.ToString("e3") & " in/sec." & lfcr
                             condlength = txtlength.Text
+                            If Not optenglish.Checked Then condlength = condlength / 25.4
                             ' Length is divided by velocity in in/s and scaled to picoseconds.
                             ' With 1 inch and vp = 1.5e8 m/s (5.9055e9 in/s), the delay is about
                             ' 169.3 ps.
                             temp = 10 ^ 12 * condlength / (vp * 39.37)
                             summary = summary & " Time Delay = " & displaystring(temp, 6) & " ps" & lfcr
-                            ' The 39.37 factors cancel, leaving 360 * length / wavelength.
-                            phasedelay = 360 * condlength * 39.37 / (lamda * 39.37)
+                            ' Length in inches over the wavelength, lamda in metres, in inches.
+                            phasedelay = 360 * condlength / (lamda * 39.37)
                             ' Brings the angle into (0, 360]. A length of 1.25 wavelengths gives
                             ' 450, then 90. Exactly 360 stays 360. The number of passes grows with
                             ' electrical length.
@@ -250,7 +251,7 @@ Partial Public Class frmmain
                                 grpgraphics.Visible = True
                             End If
 
-                            If cbographs.Text = "File" Then
+                            If cbographs.Text = "File, Loss vs. Freq" Then
                                 ' The relative path resolves against the current working
                                 ' directory, and each run overwrites the previous file.
                                 Dim objWriter As System.IO.TextWriter = New System.IO.StreamWriter("./mwi2010.txt")

@@ -163,8 +163,7 @@ Partial Public Class frmmain
             z = Math.Sqrt(xx) / (c * emad)
 
             ' microstriploss divides by z and uses dkeff, so it must run after both are set here.
-            ' It also rereads t and dk from the main-screen boxes, so the mode line below uses the
-            ' main-screen dk, not txtdkaltmethod.
+            ' It rereads t and dk from this tab's boxes.
             Call microstriploss(1)
 
             ' This is the TE1 cutoff c/(4h*sqrt(dk-1)), with h/100 taking cm to m and the division
@@ -216,11 +215,11 @@ Partial Public Class frmmain
         Try
 
 
-            t = txtcopper.Text
-            d = cbosubstratethickness.Text
-            w = txtwidth.Text
-            dk = txtdk.Text
-            df = txtdf.Text
+            t = txtcopperaltmethod.Text
+            d = txthaltmethod.Text
+            w = txtconductoraltmethod.Text
+            dk = txtdkaltmethod.Text
+            df = txtdfaltmethod.Text
 
             ' The thickness term switches form at w/d = 1/(2*pi), about 0.159.
             If (w / d) <= 1 / (2 * Math.PI) Then

@@ -150,7 +150,7 @@ Partial Public Class frmmain
 
             'Thickness of substrate for 1st fst order parallel plate mode for differnt
             'frequency range (not covered in empirical formula in reference 7)
-            mode = c / (4 * (d / 100) * Math.Sqrt(dk - 1))
+            mode = c / (4 * (d / 39.37) * Math.Sqrt(dk - 1))
             ' Converts mode to GHz for the line reported further below.
             mode = mode / (1000000000.0#)
 
@@ -270,9 +270,9 @@ Partial Public Class frmmain
             summary = summary & " Conductor Q Factor is " & displaystring(Qc, 5) & lfcr
             summary = summary & " Total Q Factor for transmission line is " & displaystring(Q0, 5) & lfcr & lfcr
 
-            ' ro2 is scaled in place, and the scaled value feeds the time delay further below, so
-            ' this must stay before it.
-            ro2 = ro2 * ((10) ^ (6))
+            ' ro2 now holds the phase velocity c / sqrt(effective dk), which feeds the time delay
+            ' further below, so this must stay before it.
+            ro2 = c / Math.Sqrt(u)
             summary = summary & " Phase Velocity = " & ro2.ToString("e3") & " meters/sec." & lfcr 'This formated number is needed for the below calculation
             'Used only the first elements of the returned formated phase velocity string to get the rounded value without the larger number of digits
             calc1 = CDbl((ro2 * 39.37).ToString.Substring(0, 12))
@@ -310,6 +310,7 @@ Partial Public Class frmmain
             summary = summary & "Temperature rise above ambient for RF Power of " & txtrfpower.Text & " Watts is " & displaystring(Double.Parse(txtrfpower.Text) * RFdToverkW, 5) & " C " & lfcr & lfcr
 
             condlength = Double.Parse(txtlength.Text)
+            If Not optenglish.Checked Then condlength = condlength / 25.4
 
 
             'This calc is showing the difference between the relative velocity at the permittivity value versus the speed of light.
@@ -319,7 +320,7 @@ Partial Public Class frmmain
 
             calc1 = (10 ^ 12) * condlength / (ro2 * 39.37)
 
-            ' The delay is 10^12 * condlength / (ro2 * 39.37) in ps, using the scaled ro2.
+            ' The delay is 10^12 * condlength / (ro2 * 39.37) in ps, with ro2 the phase velocity.
             summary = summary & " Time Delay = " & displaystring(calc1, 6) & " ps" & lfcr
             ' The 39.37 factors cancel, so this is 360 * condlength / lamdaline with both in
             ' inches. Example: 1 in against a 0.590 in wavelength gives 610 degrees, reduced below

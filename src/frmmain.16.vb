@@ -369,6 +369,7 @@ Partial Public Class frmmain
             summary = summary + "Temperature rise above ambient for RF Power of " + txtrfpower.Text + " Watts is " + displaystring(Double.Parse(txtrfpower.Text) * RFdToverkW, 5) + " C " + lfcr + lfcr
 
             condlength = Double.Parse(txtlength.Text)
+            If Not optenglish.Checked Then condlength = condlength / 25.4
 
             ' The delay is in picoseconds, with the length in inches and vp converted to in/s.
             ' For vp = 1.5e8 m/s (5.9055e9 in/s), one inch gives 169.3 ps.

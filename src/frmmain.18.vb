@@ -88,6 +88,8 @@ Partial Public Class frmmain
             End If
             'end loops
             txtwidth.Text = displaystring(wguess, 7)
+            ' The loss reads txtwidth, so it is worked out again at the width found.
+            microstripmwijavasynthesiscalc(wguess)
 
             'setup summary
             If chksummary.Checked = True Then

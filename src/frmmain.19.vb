@@ -24,7 +24,7 @@ Partial Public Class frmmain
             dk = Double.Parse(txtdk.Text)
 
 
-            potentialwidth = CDbl((condwidth) = 4.66666 * space)
+            potentialwidth = 4.66666 * space
 
 
 

@@ -116,7 +116,7 @@ Partial Public Class frmmain
             aprev = 0.412 * wprev * (munotldprev + 0.3) * (normw + 0.262) / ((normw + 0.813) * (munotldprev - 0.258) * normw)
 
             'lowest order hybrid propagation mode of the transmission line
-            mode = c / (4 * (d / 100) * Math.Sqrt(dk - 1))
+            mode = c / (4 * (d / 39.37) * Math.Sqrt(dk - 1))
             mode = mode / 10 ^ 9 'convert Hz to GHz
 
             'skin depth
@@ -156,9 +156,9 @@ Partial Public Class frmmain
             summary = summary & " Dielectric Q Factor is " & displaystring(Qd, 5) & lfcr
             summary = summary & " Conductor Q Factor is " & displaystring(Qc, 5) & lfcr
             summary = summary & " Total Q Factor for transmission line is " & displaystring(Q0, 5) & lfcr & lfcr
-            ' From here z0unloaded holds the phase-velocity figure. The unloaded impedance is not
-            ' used again.
-            z0unloaded = z0unloaded * 10 ^ 6
+            ' From here z0unloaded holds the phase velocity, c / sqrt(effective dk). The unloaded
+            ' impedance is not used again.
+            z0unloaded = c / Math.Sqrt(eeffuperin)
             summary = summary & " Phase Velocity = " & displaystring(z0unloaded, 10) & " meters/sec." & lfcr
 
             ' Substring(0, 12) truncates rather than rounds. If the value's string is shorter than
@@ -185,6 +185,7 @@ Partial Public Class frmmain
 
 
             condlength = Double.Parse(Me.txtlength.Text)
+            If Not optenglish.Checked Then condlength = condlength / 25.4
             calc1 = 10 ^ 12 * condlength / (z0unloaded * 39.37) 'time delay
             summary = summary & " Time Delay = " & displaystring(calc1, 6) & " ps" & lfcr
 

@@ -3,6 +3,7 @@
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
+Imports System.Text.RegularExpressions
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -53,6 +54,37 @@ Public Module UI
                                           End Try
                                       End Sub))
         If err IsNot Nothing Then err.Throw()
+    End Sub
+
+    ''' <summary>Chooses a design type and a mode from the form, presses Calculate, returns the report.</summary>
+    Public Function Calculate(f As frmmain, menu As ToolStripMenuItem, Optional mode As RadioButton = Nothing, Optional target As String = "50") As String
+        If menu IsNot Nothing Then menu.PerformClick()
+        If mode IsNot Nothing Then mode.Checked = True
+        f.txtimpedance.Text = target
+        f.cmdcalculate.PerformClick()
+        Return f.txtoutput.Text
+    End Function
+
+    ''' <summary>The first number that follows label in text.</summary>
+    Public Function Number(text As String, label As String) As Double
+        Dim m = Regex.Match(text, Regex.Escape(label) & "[^0-9.-]*(-?[0-9]*\.?[0-9]+(e[-+][0-9]+)?)")
+        Assert.True(m.Success, "no '" & label & "' in: " & text)
+        Return Double.Parse(m.Groups(1).Value, Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>Raises a control's Click, as a mouse click on a label does.</summary>
+    Public Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Opens the extended modeling palette the way the program offers it.</summary>
+    Public Sub OpenPalette(f As frmmain)
+        f.txtlength.Text = "2010"
+        Click(f.Label67)
+        f.cmdoptions.PerformClick()
+        f.chkextendedmodelingpalette.Checked = True
+        f.cmdoptionsok.PerformClick()
+        f.txtlength.Text = "1"
     End Sub
 
     ''' <summary>
