@@ -27,7 +27,7 @@ Partial Public Class frmmain
                         ' Declining does not stop the loop, so a later entry with the same dk
                         ' prompts again.
                         If a = vbYes Then
-                            txtcompositedk3.Text = Str(materiallist(i).df)
+                            txtcompositedf3.Text = Str(materiallist(i).df)
                             cbocomposite3.Text = materiallist(i).name
                             txtthermal.Text = materiallist(i).thermalcond
                             For a = 0 To materiallist(i).thickness.Length - 1
@@ -112,7 +112,7 @@ Partial Public Class frmmain
                                 ' Each pass first shows item a and returns as soon as the
                                 ' condition holds. If it never holds, the text stays on the last
                                 ' item.
-                                If Double.Parse(cbocompositethk1.Text) >= x Then
+                                If Double.Parse(cbocompositethk3.Text) >= x Then
                                     If a <> 0 Then
                                         calc1 = Double.Parse(cbocompositethk3.Items(a))
                                         calc2 = Double.Parse(cbocompositethk3.Items(a - 1))
@@ -174,6 +174,7 @@ Partial Public Class frmmain
         optsynthesisspace.Enabled = False
         optsynthesiswidth.Enabled = False
         optanalytical.Enabled = True
+        optanalytical.Checked = True
 
         picstripoffset.Visible = False
         picstripedge.Visible = False

@@ -556,7 +556,7 @@ Partial Public Class frmmain
             summary = ""
         End If
 
-        ' In analysis mode graphs are offered only for these four line types; every switch resets
+        ' In analysis mode graphs are offered only for these line types; every switch resets
         ' the choice to "None".
         Select Case designtype
             Case "cbcpw"
@@ -568,7 +568,7 @@ Partial Public Class frmmain
             Case "stripcmwi"
                 cbographs.Enabled = True
                 cbographs.Text = "None"
-            Case "stripcomp"
+            Case "stripcomp", "stripcomp2"
                 cbographs.Enabled = True
                 cbographs.Text = "None"
             Case Else

@@ -384,6 +384,7 @@ Partial Public Class frmmain
         picstripedge.Visible = False
 
         optanalytical.Enabled = True
+        optanalytical.Checked = True
         optsynthesisspace.Enabled = False
 
         optsynthesiswidth.Enabled = False
@@ -434,6 +435,7 @@ Partial Public Class frmmain
         optsynthesisspace.Enabled = False
         optsynthesiswidth.Enabled = False
         optanalytical.Enabled = True
+        optanalytical.Checked = True
         picstripoffset.Visible = False
         picstripedge.Visible = True
 

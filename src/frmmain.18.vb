@@ -307,7 +307,7 @@ Partial Public Class frmmain
                 Steq2 = Narrowsyn(1, aa, rs, wguess)
                 alphac = acn
             Else
-                Steq2 = Narrowsyn(1, aa, rs, wguess) * 10 * (0.4 - aw) + Wide(1, aa, rs) * 10 * (aw - 0.3)
+                Steq2 = Narrowsyn(1, aa, rs, wguess) * 10 * (0.4 - aw) + Widesyn(1, aa, rs, wguess) * 10 * (aw - 0.3)
                 alphac = acn * 10 * (0.4 - aw) + acw * 10 * (aw - 0.3)
             End If
 

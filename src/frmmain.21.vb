@@ -179,7 +179,6 @@ Partial Public Class frmmain
             cbocopper.Items.Clear()
 
             'find the dk and df of the selected material in the array
-            Dim materialindex As Integer
             Dim i, j As Integer
             For i = 0 To (materiallist.Length - 1)
                 If Not materiallist(i) Is Nothing Then

@@ -580,11 +580,7 @@ Partial Public Class frmmain
                 propertradename(cbocomposite2.Text)
                 summary = summary & "Using " & cbocompositethk2.Text & " inch " & tradename & " circuit materials." & lfcr
                 propertradename(cbocomposite3.Text)
-                summary = summary & "Using " & cbocompositethk3.Text & " inch " & tradename & " circuit materials." & lfcr
-
-
-                summary = summary & "Conductor width = " & txtwidth.Text & " in." & lfcr & lfcr
-
+                summary = summary & "Using " & cbocompositethk3.Text & " inch " & tradename & " circuit materials." & lfcr & lfcr
             Else
                 propertradename(cbocomposite1.Text)
                 summary = summary & "Using " & cbocompositethk1.Text & " mm " & tradename & " circuit materials." & lfcr
@@ -592,8 +588,7 @@ Partial Public Class frmmain
                 propertradename(cbocomposite2.Text)
                 summary = summary & "Using " & cbocompositethk2.Text & " mm " & tradename & " circuit materials." & lfcr
                 propertradename(cbocomposite3.Text)
-                summary = summary & "Using " & cbocompositethk3.Text & " mm " & tradename & " circuit materials." & lfcr
-                summary = summary & "Conductor width = " & txtwidth.Text & " mm" & lfcr & lfcr
+                summary = summary & "Using " & cbocompositethk3.Text & " mm " & tradename & " circuit materials." & lfcr & lfcr
             End If
 
             summary = summary & " Impedance = " & displaystring(z, 5) & " ohms" & lfcr

@@ -109,7 +109,7 @@ Public Class CoplanarMicrostripTests
                        f.txtoutput.Text = ""
                        f.txtfreq.Text = ""
                        f.cmdcalculate.PerformClick()
-                       Assert.NotEmpty(UI.Messages.Skip(1))
+                       Assert.NotEmpty(UI.Errors())
                        Assert.DoesNotContain("Impedance", f.txtoutput.Text)
                    End Sub)
     End Sub

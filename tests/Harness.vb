@@ -34,7 +34,7 @@ Public Module UI
 
     Private Sub CloseModal(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.Modal AndAlso f.Visible Then
+            If f.Modal AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
                 Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
@@ -56,6 +56,11 @@ Public Module UI
         If err IsNot Nothing Then err.Throw()
     End Sub
 
+    ''' <summary>The messages shown since the start notice.</summary>
+    Public Function Errors() As List(Of String)
+        Return Messages.Where(Function(m) Not m.StartsWith("MWI-2010 Software")).ToList()
+    End Function
+
     ''' <summary>Chooses a design type and a mode from the form, presses Calculate, returns the report.</summary>
     Public Function Calculate(f As frmmain, menu As ToolStripMenuItem, Optional mode As RadioButton = Nothing, Optional target As String = "50") As String
         If menu IsNot Nothing Then menu.PerformClick()
@@ -72,15 +77,15 @@ Public Module UI
         Return Double.Parse(m.Groups(1).Value, Globalization.CultureInfo.InvariantCulture)
     End Function
 
-    ''' <summary>Raises a control's Click, as a mouse click on a label does.</summary>
-    Public Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    ''' <summary>Raises a control's event, such as Click on a label or Validated on a box.</summary>
+    Public Sub Raise(c As Control, name As String)
+        GetType(Control).GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Opens the extended modeling palette the way the program offers it.</summary>
     Public Sub OpenPalette(f As frmmain)
         f.txtlength.Text = "2010"
-        Click(f.Label67)
+        Raise(f.Label67, "Click")
         f.cmdoptions.PerformClick()
         f.chkextendedmodelingpalette.Checked = True
         f.cmdoptionsok.PerformClick()
@@ -101,9 +106,10 @@ Public Module UI
                         w.WriteLine("")
                     End Using
                 End If
+                WindowsApplication1.My.MyProject.Forms.frmmain = Nothing
+                main.materiallist = Nothing
                 Messages.Clear()
                 Answers.Clear()
-                WindowsApplication1.My.MyProject.Forms.frmmain = Nothing
                 Dim f = WindowsApplication1.My.MyProject.Forms.frmmain
                 f.Show()
                 Application.DoEvents()
