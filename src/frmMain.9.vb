@@ -516,6 +516,8 @@ Partial Public Class frmmain
                 End If
             Next
 
+            ' The flag lets this default be the one copper choice that cbocopper's handler replaces.
+            materialchanged = True
             ' These laminates default to copper entry 4 and roughness(4), the others to entry 0;
             ' the listed ones need at least five copper and roughness entries.
             If (txtmaterial.Text = "RT/duroid 5870") Or (txtmaterial.Text = "RT/duroid 5880") Or (txtmaterial.Text = "RT/duroid 6002") Or (txtmaterial.Text = "RT/duroid 6006") Or (txtmaterial.Text = "RT/duroid 6010LM") Or (txtmaterial.Text = "RT/duroid 6202") Then
@@ -535,7 +537,6 @@ Partial Public Class frmmain
 
 
             ' A new material resets the conductor to copper.
-            materialchanged = True
             cboconductortype.Text = "Copper"
             txtconductivity.Text = "5.813"
         Catch ex As Exception

@@ -58,7 +58,8 @@ Public Class frmeditmaterial
                     chk1ozrldcopper.Checked = False
                     chk2ozrldcopper.Checked = False
                     Dim strcopper As String
-                    For i = 0 To materiallist(j).copperthickness.Length - 1
+                    ' The last slot is the empty one that newentry always leaves, so it is skipped.
+                    For i = 0 To materiallist(j).copperthickness.Length - 2
                         strcopper = materiallist(j).copperthickness(i)
                         If strcopper = "1/4oz ED" Then
                             chk14ozedcopper.Checked = True

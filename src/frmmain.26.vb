@@ -150,7 +150,7 @@ Partial Public Class frmmain
                                 End If
                             End If
                         Next
-                        cbosubstratethickness.Text = cbosubstratethickness.Items(valcon)
+                        cbosubstratethickness.Text = cbosubstratethickness.Items(0)
                         Exit For
                     End If
                 ElseIf txtmaterial.Text = "Unknown" Then
@@ -183,7 +183,7 @@ Partial Public Class frmmain
                 End If
             Next
 
-            cbocompositethk1.Text = cbocompositethk1.Items(tempthksub)
+            cbocompositethk1.Text = cbocompositethk1.Items(0)
             For valend = 0 To materiallist.Length - 1
                 If materiallist(valend) Is Nothing = False Then
                     If cbocomposite3.Text = materiallist(valend).name Then
@@ -205,7 +205,7 @@ Partial Public Class frmmain
                 End If
             Next
 
-            cbocompositethk3.Text = cbocompositethk3.Items(tempy)
+            cbocompositethk3.Text = cbocompositethk3.Items(0)
 
             ' Presets are stored both as inches and as microns (inches × 25400): 0.0006 in is
             ' 15.24 µm and 0.0013 in is 33.02 µm. Every material branch gives the same numbers. A

@@ -27,16 +27,17 @@ Partial Public Class frmmain
         Dim tempthickness As Double
         Dim themax As Integer
         Try
-            If chkadjustdk.Checked Then
+            If adjustdk Then
                 ' dk is re-read from the text box before the material switch, so invalid text
                 ' stops the handler at the message below.
                 dk = Double.Parse(txtdk.Text)
                 If txtmaterial.Text <> "Unknown" Then
                     Board = txtmaterial.Text
                 End If
-                ' j is whole thousandths of the entered thickness and is compared against themax
-                ' for each material.
+                ' j is whole thousandths of an inch of the entered thickness and is compared
+                ' against themax for each material. A metric thickness is converted from mm.
                 tempthickness = Double.Parse(cbosubstratethickness.Text) * 1000
+                If Not optenglish.Checked Then tempthickness = Math.Round(tempthickness * 39.37 / 1000, 2)
                 j = Int(tempthickness)
                 Select Case Board
                     Case "RT/duroid 5870"
@@ -87,7 +88,7 @@ Partial Public Class frmmain
                         temp = 0.00632
                         themax = 60
                         er = 9.82
-                    Case "UltraLam 3850"
+                    Case "ULTRALAM 3850"
                         temp = 0.03
                         er = 2.91
                         themax = 4
@@ -239,12 +240,12 @@ Partial Public Class frmmain
                         txtdk.Text = "7.6"
                         Exit Sub
                     Case Else
-
+                        ' No correction is known for this material, so its Dk stays.
+                        Exit Sub
                 End Select
                 ' Linear correction for the materials that did not exit above: dk = er + temp *
                 ' (themax - j + 1). Boards thicker than themax keep er. Example: RO3006 at 0.020
-                ' has j = 20, which is 41 steps, so 6.39 + 41 * 0.0025 = 6.4925. A name that
-                ' matches no case leaves er, temp and themax at zero.
+                ' has j = 20, which is 41 steps, so 6.39 + 41 * 0.0025 = 6.4925.
                 dk = er
                 If j <= themax Then
                     For i = themax To j Step -1

@@ -77,19 +77,41 @@ Public Module UI
         Return Double.Parse(m.Groups(1).Value, Globalization.CultureInfo.InvariantCulture)
     End Function
 
+    ''' <summary>Picks a material in the list as a click does: the handler reads the item under the mouse.</summary>
+    Public Sub PickMaterial(f As frmmain, name As String)
+        Dim item = f.lsvmaterial.Items.Cast(Of ListViewItem).First(Function(i) i.Text = name)
+        item.EnsureVisible()
+        Application.DoEvents()
+        Dim b = item.Bounds
+        Cursor.Position = f.lsvmaterial.PointToScreen(New Drawing.Point(b.Left + 5, b.Top + b.Height \ 2))
+        f.lsvmaterial.SelectedItems.Clear()
+        item.Selected = True
+    End Sub
+
     ''' <summary>Raises a control's event, such as Click on a label or Validated on a box.</summary>
     Public Sub Raise(c As Control, name As String)
         GetType(Control).GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Opens the extended modeling palette the way the program offers it.</summary>
-    Public Sub OpenPalette(f As frmmain)
+    ''' <summary>Opens the Options panel, lets set tick its boxes, and presses OK or Cancel.</summary>
+    Public Sub Options(f As frmmain, settings As Action, Optional ok As Boolean = True)
+        Dim length = f.txtlength.Text
         f.txtlength.Text = "2010"
         Raise(f.Label67, "Click")
+        f.txtlength.Text = length
         f.cmdoptions.PerformClick()
-        f.chkextendedmodelingpalette.Checked = True
-        f.cmdoptionsok.PerformClick()
-        f.txtlength.Text = "1"
+        settings()
+        If ok Then f.cmdoptionsok.PerformClick() Else f.cmdoptionscancel.PerformClick()
+    End Sub
+
+    ''' <summary>Picks an entry of a list box by its value, as the user does.</summary>
+    Public Sub Pick(box As ComboBox, value As String)
+        box.SelectedIndex = box.Items.Cast(Of Object).ToList().FindIndex(Function(i) CDbl(i) = CDbl(value))
+    End Sub
+
+    ''' <summary>Opens the extended modeling palette the way the program offers it.</summary>
+    Public Sub OpenPalette(f As frmmain)
+        Options(f, Sub() f.chkextendedmodelingpalette.Checked = True)
     End Sub
 
     ''' <summary>
