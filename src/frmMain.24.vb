@@ -367,7 +367,7 @@ Partial Public Class frmmain
             L = Double.Parse(txtinductance.Text)
             C = Double.Parse(txtcapaciatance.Text)
 
-            freq = 0.15915494309189533576888376337251 * (Math.Sqrt((L * C) / 1000))
+            freq = 0.15915494309189533576888376337251 / (Math.Sqrt(L * C * 1000))
             freq = freq * 1000
             txtfrequency.Text = Str(freq)
         Catch

@@ -519,7 +519,7 @@ Partial Public Class frmmain
             End If
 
             'This section outlines the calculations for quarter wave matching
-            reflectioncoefficent(ZS, Nso, zp, Nshn, Nsho, ZLN, LenN, motorl, Nsm, argz, ZL)
+            reflectioncoefficent(ZS, Nso, zp, capd, ArgY, ZLN, LenN, motorl, Nsm, argz, ZL)
             ' This has the VSWR form (1 + |G|)/(1 - |G|). A quarter-wave section at a voltage
             ' minimum needs Z0/sqrt(S), and one at a maximum needs Z0*sqrt(S).
             PhasegNet = (1 + capd) / (1 - capd)
@@ -551,7 +551,7 @@ Partial Public Class frmmain
                 Ls1 = Ls1 - 0.5
             End If
             ny1 = nz1
-            stublength(ny1, zp)
+            lflplusdiff2 = stublength(ny1, zp)
             summary = summary & "Single stub matching DS = " & Str(Ls1) & " and LS = " & Str(lflplusdiff2) & newline
 
             'This section outlines the calculations for single stub matching (inductor ads)
@@ -564,7 +564,7 @@ Partial Public Class frmmain
                 Ls1 = Ls1 - 0.5
             End If
             ny1 = nz1
-            stublength(ny1, zp)
+            lflplusdiff2 = stublength(ny1, zp)
             summary = summary & "Single stub matching DS = " & Str(Ls1) & " and LS = " & Str(lflplusdiff2) & newline & newline
 
             'This section outlines the calculations for double stub matching when one stub is required a distance d1 from the load
@@ -574,7 +574,7 @@ Partial Public Class frmmain
             ArgZm = ArgY - (4 * Math.PI * d1)
             ZLN = capd * Math.Cos(ArgZm)
             LenN = capd * Math.Sin(ArgZm)
-            reflectioncoefficent(ZS, Nso, zp, Nshn, Nsho, ZLN, LenN, motorl, Nsm, argz, ZL)
+            reflectioncoefficent(ZS, Nso, zp, capd, ArgY, ZLN, LenN, motorl, Nsm, argz, ZL)
             MDo = -capd * Math.Cos(ArgY)
             Nmdn = -capd * Math.Sin(ArgY)
 
@@ -588,10 +588,10 @@ Partial Public Class frmmain
                 re = nz / ny + Math.Sqrt(1 / (zre * ny * ny) - 1)
                 bstub = -zim + ((re * re * ny * nz) - re * (nz * nz - ny * ny)) / (1 - (2 * re * ny * nz) + (re * re * ny * ny))
                 ny1 = bstub
-                stublength(ny1, zp)
+                lflplusdiff2 = stublength(ny1, zp)
                 NLS1 = lflplusdiff2
                 ny1 = re
-                stublength(ny1, zp)
+                lflplusdiff2 = stublength(ny1, zp)
                 NLS2 = lflplusdiff2
                 summary = summary & "Double stub matching L1 = " & Str(NLS1) & " and L2 = " & Str(NLS2) & newline
 
@@ -599,10 +599,10 @@ Partial Public Class frmmain
                 re = nz / ny - Math.Sqrt(1 / (zre * ny * ny) - 1)
                 bstub = -zim + ((re * re * ny * nz) - re * (nz * nz - ny * ny)) / (1 - (2 * re * ny * nz) + (re * re * ny * ny))
                 ny1 = bstub
-                stublength(ny1, zp)
+                lflplusdiff2 = stublength(ny1, zp)
                 NLS1 = lflplusdiff2
                 ny1 = re
-                stublength(ny1, zp)
+                lflplusdiff2 = stublength(ny1, zp)
                 NLS2 = lflplusdiff2
                 summary = summary & "Double stub matching L1 = " & Str(NLS1) & " and L2 = " & Str(NLS2) & newline
 
@@ -621,8 +621,8 @@ Partial Public Class frmmain
 
     End Sub
 
-    'Returns the reflection value in the form of a comtlex function f(zl)
-    Public Function reflectioncoefficent(ByVal real As Double, ByVal imag As Double, ByVal gamma As Double, ByVal mag As Double, ByVal pang As Double, ByVal r As Double, ByVal x As Double, ByVal mn As Double, ByVal md As Double, ByVal pn As Double, ByVal pd As Double) As Double
+    'Returns the reflection value in the form of a comtlex function f(zl); its magnitude and angle come back in mag and pang
+    Public Function reflectioncoefficent(ByVal real As Double, ByVal imag As Double, ByVal gamma As Double, ByRef mag As Double, ByRef pang As Double, ByVal r As Double, ByVal x As Double, ByVal mn As Double, ByVal md As Double, ByVal pn As Double, ByVal pd As Double) As Double
         Dim Nym As Double
         Dim Nyp As Double
 
@@ -638,6 +638,8 @@ Partial Public Class frmmain
             pd = pang
             Nym = mn / md
             Nyp = pn - pd
+            mag = Nym
+            pang = Nyp
             Return gamma
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message)
@@ -647,7 +649,7 @@ Partial Public Class frmmain
     End Function
 
     'converts a complex number from Rectangular to Polar form
-    Public Function complexrecttopolar(ByVal imag As Double, ByVal gamma As Double, ByVal real As Double, ByVal pang As Double, ByVal mag As Double) As Double
+    Public Function complexrecttopolar(ByVal imag As Double, ByVal gamma As Double, ByVal real As Double, ByRef pang As Double, ByRef mag As Double) As Double
 
         Try
             ' The angle lies in (-pi/2, 3pi/2]. A negative real part adds pi, and a zero real part
@@ -681,7 +683,7 @@ Partial Public Class frmmain
             If (s1 < 0) Then
                 s1 = s1 + 0.5
             End If
-            Return gamma
+            Return s1
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message)
 

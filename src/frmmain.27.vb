@@ -19,6 +19,15 @@ Partial Public Class frmmain
         Dim wftemp As IO.TextWriter = New IO.StreamWriter("./phaselengthdk.txt")
         text2inch = reader2inch.ReadToEnd()
         text6inch = reader6inch.ReadToEnd()
+        reader2inch.Close()
+        reader6inch.Close()
+        wftemp.Close()
+        ' The lists hold only this run's rows.
+        freqphaselengthdk.Clear()
+        phaselengthdk2inch.Clear()
+        phaselengthdk6inch.Clear()
+        phaselengthdkresults.Clear()
+        tempphaselengthdk.Clear()
         Dim wf As IO.TextWriter
         Dim rise, riseongoing As Boolean
         Dim wrapcalc As Double

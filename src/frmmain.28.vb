@@ -281,6 +281,11 @@ Partial Public Class frmmain
         Reader.Close()
         Reader2.Close()
         MyWrite.Close()
+        ' The lists hold only this run's rows.
+        freqphaselengthdk.Clear()
+        phaselengthdk2inch.Clear()
+        phaselengthdk6inch.Clear()
+        phaselengthdkresults.Clear()
         ' Converting lfcr to Char uses only its first character as the line separator.
         phasearray2inch = phase2inchstr.Split(New Char() {lfcr})
         phasearray6inch = phase6inchstr.Split(New Char() {lfcr})
@@ -318,10 +323,10 @@ Partial Public Class frmmain
         deltalenght = deltalenght / 39.37
         Try
 
-            ' Index 2 skips two header lines, and the upper bound drops the last two split pieces,
-            ' such as the empty piece after a trailing separator. The 6-inch loop uses the 2-inch
-            ' count, so the 6-inch file needs at least as many lines.
-            For i = 2 To numberofphasevalues - 3
+            ' Index 2 skips two header lines, and the upper bound drops the last split piece, the
+            ' empty piece after a trailing separator. The 6-inch loop uses the 2-inch count, so
+            ' the 6-inch file needs at least as many lines.
+            For i = 2 To numberofphasevalues - 2
 
                 Dim data() As String = phasearray2inch(i).Split(New Char() {","c})
                 freqphaselengthdk.Add(Double.Parse(data(0)))
@@ -329,13 +334,12 @@ Partial Public Class frmmain
                 phaselengthdkresults.Add(0)
 
             Next
-            For i = 2 To numberofphasevalues - 3
+            For i = 2 To numberofphasevalues - 2
 
                 Dim data() As String = phasearray6inch(i).Split(New Char() {","c})
                 phaselengthdk6inch.Add(Double.Parse(data(1)))
             Next
-            ' The last parsed row is never computed and stays 0.
-            For i = 0 To freqphaselengthdk.Count - 2
+            For i = 0 To freqphaselengthdk.Count - 1
                 If optstriplinephaselength.Checked = True Then
                     phaselengthdkresults(i) = phaselengthdk6inch(i) - phaselengthdk2inch(i)
                     ' Dk = (c * phase difference in radians / (2 * pi * f * length difference))^2.
@@ -349,9 +353,7 @@ Partial Public Class frmmain
                 Else
                     phaselengthdkresults(i) = phaselengthdk6inch(i) - phaselengthdk2inch(i)
                     LengthPerDegree = 360 * deltalenght / phaselengthdkresults(i)
-                    ' The frequency is multiplied by 1e9 here but not in the phase-length branch
-                    ' above.
-                    phaselengthdkresults(i) = Math.Pow((cp / ((freqphaselengthdk(i) * 10 ^ 9) * LengthPerDegree)), 2)
+                    phaselengthdkresults(i) = Math.Pow((cp / (freqphaselengthdk(i) * LengthPerDegree)), 2)
                 End If
             Next i
 
@@ -360,6 +362,7 @@ Partial Public Class frmmain
             ' itself is not written.
             For i = istart To (iend - 1)
                 loopsafetystop = 0
+                pi = pi + phaselengthdkresults(i)
                 output = output + "          " + displaystring(freqphaselengthdk(i) / 1000000000.0, 3) + "                        " + displaystring(phaselengthdkresults(i).ToString, 5) + lfcr
                 outputphaselengthsolve = outputphaselengthsolve + displaystring(freqphaselengthdk(i) / 1000000000.0, 3) + "," + displaystring(phaselengthdkresults(i).ToString, 5) + lfcr
             Next
