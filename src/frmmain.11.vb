@@ -171,7 +171,7 @@ Partial Public Class frmmain
                             ' 169.3 ps.
                             temp = 10 ^ 12 * condlength / (vp * 39.37)
                             summary = summary & " Time Delay = " & displaystring(temp, 6) & " ps" & lfcr
-                            ' Length in inches over the wavelength, lamda in metres, in inches.
+                            ' Length in inches over the wavelength, lamda taken from metres to inches.
                             phasedelay = 360 * condlength / (lamda * 39.37)
                             ' Brings the angle into (0, 360]. A length of 1.25 wavelengths gives
                             ' 450, then 90. Exactly 360 stays 360. The number of passes grows with
