@@ -93,7 +93,7 @@ Public Module UI
         GetType(Control).GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Opens the Options panel, lets set tick its boxes, and presses OK or Cancel.</summary>
+    ''' <summary>Opens the Options panel, lets settings tick its boxes, and presses OK or Cancel.</summary>
     Public Sub Options(f As frmmain, settings As Action, Optional ok As Boolean = True)
         Dim length = f.txtlength.Text
         f.txtlength.Text = "2010"
@@ -116,7 +116,8 @@ Public Module UI
 
     ''' <summary>
     ''' Starts the program's main form afresh, as My.Application does, in a new working directory
-    ''' holding license.txt as registration writes it (or none), and runs action on it.
+    ''' holding license.txt as registration writes it (or none), with the material list unloaded as in
+    ''' a new process, and runs action on it.
     ''' </summary>
     Public Sub Program(action As Action(Of frmmain), Optional registered As Boolean = True)
         Run(Sub()
