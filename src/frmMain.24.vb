@@ -30,11 +30,17 @@ Partial Public Class frmmain
                             txtcompositedf3.Text = Str(materiallist(i).df)
                             cbocomposite3.Text = materiallist(i).name
                             txtthermal.Text = materiallist(i).thermalcond
+                            ' The list is rebuilt, so a second load offers each thickness once.
+                            cbocompositethk3.Items.Clear()
                             For a = 0 To materiallist(i).thickness.Length - 1
-                                ' Zero thicknesses are skipped so they are never offered. Items
-                                ' are appended to whatever the list already holds.
+                                ' Zero thicknesses are skipped so they are never offered. Metric
+                                ' thicknesses are offered in mm, as on a change of material.
                                 If materiallist(i).thickness(a) <> 0.0 And materiallist(i).thickness(a) <> 0.0 Then
-                                    cbocompositethk3.Items.Add(materiallist(i).thickness(a))
+                                    If optenglish.Checked = True Then
+                                        cbocompositethk3.Items.Add(materiallist(i).thickness(a))
+                                    Else
+                                        cbocompositethk3.Items.Add(displaystring(materiallist(i).thickness(a) / 39.37 * 1000, 5))
+                                    End If
                                 End If
                             Next
                             'remove all the items from the cbocopper box.  They may not all applicable.
@@ -46,7 +52,7 @@ Partial Public Class frmmain
                                 End If
                             Next
 
-                            cbocompositethk3.Text = Str(materiallist(i).thickness(0))
+                            cbocompositethk3.Text = cbocompositethk3.Items(0)
 
                             strmaterial = cbocomposite3.Text
                             Select Case strmaterial
@@ -58,11 +64,12 @@ Partial Public Class frmmain
                                 Case Else
                                     cbocopper.Text = cbocopper.Items.Item(0)
                             End Select
-                            ' The copper thickness text is set from the weight name. Only 3/8oz
-                            ' switches to a different value when English units are off.
+                            ' The copper thickness text is set from the weight name, in inches, or
+                            ' in micrometres (inches × 25400) when English units are off.
                             Select Case cbocopper.Text
                                 Case "1/4oz ED"
                                     txtcopper.Text = "0.00035"
+                                    If optenglish.Checked = False Then txtcopper.Text = "8.89"
                                 Case "3/8oz ED"
                                     txtcopper.Text = "0.000525"
                                     If optenglish.Checked = False Then
@@ -77,6 +84,7 @@ Partial Public Class frmmain
                                         Case Else
                                             txtcopper.Text = Str(0.0006)
                                     End Select
+                                    If optenglish.Checked = False Then txtcopper.Text = "15.24"
                                 Case "1oz ED"
                                     Select Case strmaterial
                                         Case "RO4350", "RO4003"
@@ -84,6 +92,7 @@ Partial Public Class frmmain
                                         Case Else
                                             txtcopper.Text = Str(0.0013)
                                     End Select
+                                    If optenglish.Checked = False Then txtcopper.Text = "33.02"
                                 Case "2oz ED"
                                     Select Case strmaterial
                                         Case "RO4350", "RO4003"
@@ -91,12 +100,16 @@ Partial Public Class frmmain
                                         Case Else
                                             txtcopper.Text = Str(0.0026)
                                     End Select
+                                    If optenglish.Checked = False Then txtcopper.Text = "66.04"
                                 Case "1/2oz RLD"
                                     txtcopper.Text = Str(0.0006)
+                                    If optenglish.Checked = False Then txtcopper.Text = "15.24"
                                 Case "1oz RLD"
                                     txtcopper.Text = Str(0.0013)
+                                    If optenglish.Checked = False Then txtcopper.Text = "33.02"
                                 Case "2oz RLD"
                                     txtcopper.Text = Str(0.0026)
+                                    If optenglish.Checked = False Then txtcopper.Text = "66.04"
                                 ' An unknown weight clears the copper choice and roughness so the
                                 ' user has to enter them.
                                 Case Else

@@ -379,8 +379,9 @@ Partial Public Class frmmain
             'phase delay in degrees
             phasedelay = 360 * condlength * 39.37 / (Lamdag * 39.37)
 
-            ' This reduces the phase to at most 360 degrees, and an exact 360 stays 360.
-            Do While phasedelay > 360
+            ' This reduces the phase to at most 360 degrees, and an exact 360 stays 360. At zero
+            ' frequency Lamdag is 0 and the phase is infinite, which no subtraction reduces.
+            Do While phasedelay > 360 AndAlso Not Double.IsInfinity(phasedelay)
                 phasedelay = phasedelay - 360
             Loop
 

@@ -289,6 +289,8 @@ Partial Public Class frmmain
                 ' The bracket is a roughness factor. Atan of a non-negative value lies in [0,
                 ' π/2), so rs is scaled by 1 at zero rms, rising to just under 2 as rms grows.
                 rs = 0.00825 * Math.Sqrt(sb) * (1 + (2 / Math.PI) * Math.Atan(1.4 * ((rms / (2.1 * Math.Sqrt(1 / sb))) ^ 2)))
+            Else
+                rs = 0
             End If
 
             ' This reduces to 1/Sqrt(sigma), so surface resistance scales inversely with the
@@ -347,7 +349,8 @@ Partial Public Class frmmain
             z = Steq2       'impedance value
 
         Catch ex As Exception
-            MessageBox.Show("An Error occured.  Please check entered values to be numbers only. " + ex.Message)
+            ' The synthesis that calls this shows the message once and stops its search.
+            Throw
         End Try
     End Function
 
@@ -424,23 +427,25 @@ Partial Public Class frmmain
 
             End If
 
+            Dim unitname As String = " inch "
+            If optenglish.Checked = False Then unitname = " mm "
             If designtype = "stripcomp" Then
                 summary = summary + (" Composite Stripline") + lfcr
                 summary = summary + (" Solving for Conductor Width") + lfcr
 
                 propertradename(cbocomposite1.Text)
-                summary = summary + ("Using " + cbocompositethk1.Text + " inch " + tradename + " circuit materials.") + lfcr
+                summary = summary + ("Using " + cbocompositethk1.Text + unitname + tradename + " circuit materials.") + lfcr
                 propertradename(cbocomposite2.Text)
-                summary = summary + ("Using " + cbocompositethk2.Text + " inch " + tradename + " circuit materials.") + lfcr
+                summary = summary + ("Using " + cbocompositethk2.Text + unitname + tradename + " circuit materials.") + lfcr
                 propertradename(cbocomposite3.Text)
-                summary = summary + ("Using " + cbocompositethk3.Text + " inch " + tradename + " circuit materials.") + lfcr + lfcr
+                summary = summary + ("Using " + cbocompositethk3.Text + unitname + tradename + " circuit materials.") + lfcr + lfcr
 
 
             Else
                 summary = summary + (" Conventional Stripline ") + lfcr
                 summary = summary + (" Solving Synthesis for Conductor Width") + lfcr
                 propertradename(txtmaterial.Text)
-                summary = summary + ("Using " + cbosubstratethickness.Text + " inch " + tradename + " circuit materials.") + lfcr + lfcr
+                summary = summary + ("Using " + cbosubstratethickness.Text + unitname + tradename + " circuit materials.") + lfcr + lfcr
 
             End If
 

@@ -96,8 +96,8 @@ Partial Public Class frmmain
 
         Dim lastthickness As Double
         ' The previous thickness is read before the list is cleared, so the nearest match can be
-        ' chosen again. This parse sits outside the Try, so the box must already hold a number.
-        lastthickness = Double.Parse(cbocompositethk1.Text)
+        ' chosen again. An empty or non-numeric box counts as 0, so the first thickness is chosen.
+        Double.TryParse(cbocompositethk1.Text, lastthickness)
 
         Try
             cbocompositethk1.Items.Clear()
@@ -170,8 +170,8 @@ Partial Public Class frmmain
 
         Dim lastthickness As Double
         ' This is read before the lists are cleared, for the nearest-match step at the end. Like
-        ' layer 1, it sits outside the Try.
-        lastthickness = Double.Parse(cbocompositethk3.Text)
+        ' layer 1, an empty or non-numeric box counts as 0.
+        Double.TryParse(cbocompositethk3.Text, lastthickness)
 
         Try
             cbocompositethk3.Items.Clear()

@@ -197,6 +197,8 @@ Partial Public Class frmmain
             Kop = Kop * (1 / Tanh(Math.PI * (cff + space) / (2 * b)))
             Zio = 30 * Math.PI / Sqrt(dk)
             Zio = Zio * ellipticfunction(Sqrt(1 - Kop ^ 2), 50) / ellipticfunction(Kop, 50)
+            ' The width synthesis reads the odd-mode impedance from zodd.
+            zodd = Zio
             If Zio = 0 Then
                 db = 1 ^ 9
             Else
@@ -283,6 +285,7 @@ Partial Public Class frmmain
         Dim z0o As Double
         Dim zevenmode As Double
         Dim zoddmode As Double
+        Dim tcopper As Double
 
         Try
             'get parameters from screen
@@ -340,6 +343,7 @@ Partial Public Class frmmain
             ' Alpha at 0 metals thickness
             '=============================
 
+            tcopper = t
             t = 0.0000000001
             If optenglish.Checked = False Then
                 t = t * 39.37 / 1000000
@@ -414,8 +418,9 @@ Partial Public Class frmmain
             c12 = 0.0885 * dk / Math.PI
             c12 = c12 * (calc3 * calc2)
 
-            ' At this point t is the near-zero value set above, not the entered copper thickness.
-            If space / t <= 5 Then
+            ' The narrow-gap branch compares the space with the entered copper thickness, kept in
+            ' tcopper, since t now holds the near-zero value set above.
+            If space / tcopper <= 5 Then
                 calc1 = 2 / 377 * (c12 / dk - c0 / dk) + 2 / (377 * space)
                 calc2 = 1 / z0o - 1 / summ2
                 calc3 = 1 / z0o
@@ -444,8 +449,8 @@ Partial Public Class frmmain
     ''' <summary>
     ''' This finds a width in two stages. A coarse stage steps 0.001 until the result is within 10
     ''' ohms of the target. A fine stage steps 0.0001 (thicker boards, d &gt; 0.02) or 0.00003 until
-    ''' it is within 0.1 ohm. Each stage stops after 1000 passes. The step goes up while zodd is
-    ''' below the target and down otherwise.
+    ''' it is within 0.1 ohm. Each stage stops after 1000 passes. A wider strip lowers zodd, so
+    ''' the width goes down while zodd is below the target and up otherwise.
     ''' </summary>
     Function stripedgecoupledsynwidth(ByVal blar As Double) As Double
 
@@ -478,9 +483,9 @@ Partial Public Class frmmain
             loopsafetystop = 0
             Do
                 If zodd < Zo Then
-                    wo = wo + tempincrement
-                Else
                     wo = wo - tempincrement
+                Else
+                    wo = wo + tempincrement
                 End If
                 stripedgecoupled(wo)
                 loopsafetystop = loopsafetystop + 1
@@ -504,9 +509,9 @@ Partial Public Class frmmain
             loopsafetystop = 0
             Do
                 If zodd < Zo Then
-                    wo = wo + tempincrement
-                Else
                     wo = wo - tempincrement
+                Else
+                    wo = wo + tempincrement
                 End If
                 stripedgecoupled(wo)
                 loopsafetystop = loopsafetystop + 1
@@ -531,7 +536,11 @@ Partial Public Class frmmain
 
             End If
 
-            txtwidth.Text = displaystring(wo, 7)
+            If optenglish.Checked = False Then
+                txtwidth.Text = displaystring((wo / 39.37) * 1000, 7)
+            Else
+                txtwidth.Text = displaystring(wo, 7)
+            End If
 
             If chksummary.Checked = True Then
                 summary = ""
@@ -571,8 +580,8 @@ Partial Public Class frmmain
 
     ''' <summary>
     ''' This raises k2 from 0.05 in steps of 0.0001 until the mapped width Ze exceeds w/b, with b =
-    ''' 2d + space. There is no pass limit, so the loop ends only when Ze passes w/b or an error is
-    ''' thrown. Example: d = 0.01 and s = 0.005 give b = 0.025.
+    ''' 2d + space. A modulus can't reach 1, so the search also ends there, and a k2 of 1 or more
+    ''' tells the caller that no modulus fits. Example: d = 0.01 and s = 0.005 give b = 0.025.
     ''' </summary>
     Function k_solver() As Double
 
@@ -618,7 +627,7 @@ Partial Public Class frmmain
             calc2 = space / b * Log((1 + x / k2) / (1 - x / k2))
 
             Ze = 1 / Math.PI * (calc3 - calc2)
-        Loop Until Ze > e
+        Loop Until Ze > e Or k2 >= 1
         'returns k2
         k_solver = k2
 
@@ -672,6 +681,10 @@ Partial Public Class frmmain
             ' begin conformal mapping method
             '===============================
             k2 = k_solver()
+            If k2 >= 1 Then
+                MessageBox.Show("Calculation Stopped !" & lfcr & lfcr & "The conductor width is too large for this model" & lfcr & "with this space and substrate thickness.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Function
+            End If
             kp = (1 - k2 ^ 2) ^ 0.5
 
             B = 2 * d + space

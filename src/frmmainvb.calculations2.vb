@@ -468,7 +468,8 @@ Partial Public Class frmmain
 
 
         Catch ex As Exception
-            MessageBox.Show("Error: " & ex.Message)
+            ' offsetSLZ0synthesis shows the message once and stops its search.
+            Throw
         End Try
 
         Return OffsetSLZ0synthesiscalc

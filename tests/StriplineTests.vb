@@ -150,4 +150,80 @@ Public Class StriplineTests
                        Assert.True(f.cbographs.Enabled)
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub CompositeLayerMaterialWithAnEmptyThickness()
+        UI.Program(Sub(f)
+                       f.DielectricLayersToolStripMenuItem1.PerformClick()
+                       f.cbocompositethk1.Text = ""
+                       f.cbocomposite1.Text = "TMM10"
+                       Assert.Equal(9.56, CDbl(f.txtcompositedk1.Text))
+                       f.cbocompositethk3.Text = "x"
+                       f.cbocomposite3.Text = "RO3003"
+                       Assert.Equal(3, CDbl(f.txtcompositedk3.Text))
+                       Assert.Empty(UI.Errors())
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LayerThreeDkCheckInMetricLoadsOnce()
+        UI.Program(Sub(f)
+                       f.optmetric.Checked = True
+                       f.DielectricLayersToolStripMenuItem1.PerformClick()
+                       f.cbocomposite3.Text = "RT/duroid 5870"
+                       For Each pass In {1, 2}
+                           f.cbocompositethk3.Text = "0.508"
+                           f.txtcompositedk3.Text = "2.33"
+                           UI.Answers.Enqueue(DialogResult.Yes)
+                           UI.Raise(f.txtcompositedk3, "Validated")
+                           Assert.Equal(7, f.cbocompositethk3.Items.Count)
+                           Assert.Equal(0.508, CDbl(f.cbocompositethk3.Text))
+                           Assert.Equal(15.24, CDbl(f.txtcopper.Text))
+                       Next
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EdgeCoupledWidthSynthesis()
+        UI.Program(Sub(f)
+                       f.EdgeCoupledToolStripMenuItem2.PerformClick()
+                       For Each metric In {False, True}
+                           f.optmetric.Checked = metric
+                           f.optsynthesiswidth.Checked = True
+                           Dim r = UI.Calculate(f, Nothing, Nothing, "40")
+                           Assert.InRange(UI.Number(r, "Actual model Odd Mode impedance is ="), 39.5, 40.5)
+                           Assert.InRange(UI.Number(UI.Calculate(f, Nothing, f.optanalytical, "40"), "Odd mode impedance ="), 39.5, 40.5)
+                       Next
+                       Assert.Empty(UI.Errors())
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SynthesisStopsAtTheFirstBadValue()
+        UI.Program(Sub(f)
+                       f.HomogenousToolStripMenuItem.PerformClick()
+                       f.txtfreq.Text = ""
+                       UI.Calculate(f, Nothing, f.optsynthesiswidth)
+                       Assert.Single(UI.Errors())
+                       f.txtfreq.Text = "2"
+                       UI.Messages.Clear()
+                       f.DielectricLayersToolStripMenuItem3.PerformClick()
+                       f.txtcompositedk1.Text = ""
+                       UI.Calculate(f, Nothing, f.optsynthesiswidth)
+                       Assert.Single(UI.Errors())
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BroadsideTooWideForTheModelStops()
+        UI.Program(Sub(f)
+                       f.BroadsideCoupledToolStripMenuItem.PerformClick()
+                       f.txtoutput.Text = ""
+                       f.cbosubstratethickness.Text = "0.010"
+                       f.txtspace.Text = "0.005"
+                       f.txtwidth.Text = "0.2"
+                       Assert.DoesNotContain("Impedance", UI.Calculate(f, Nothing))
+                       Assert.Contains(UI.Messages, Function(m) m.StartsWith("Calculation Stopped"))
+                   End Sub)
+    End Sub
 End Class
