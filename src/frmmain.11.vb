@@ -83,7 +83,7 @@ Partial Public Class frmmain
                     MsgBox("You need to enter a circuit length number that is greater than 0")
                     Exit Sub
                 End If
-                If txtconductivitymain.Text = "" Or txtconductivitymain.Text < 0 Then
+                If txtconductivitymain.Text = "" Or txtconductivitymain.Text <= 0 Then
                     MsgBox("You need to enter a conductivity number that is greater than 0")
                     Exit Sub
                 End If

@@ -205,8 +205,9 @@ Partial Public Class frmmain
             End If
 
         Catch ex As Exception
-            ' Double.Parse throws on non-numeric text, which lands here. The function then returns
-            ' 0, and any fields already written stay as they are.
+            ' Double.Parse throws on non-numeric text, which lands here. A synthesis gets the error
+            ' and shows it once; an analysis shows it here and returns 0.
+            If optsynthesisspace.Checked Or optsynthesiswidth.Checked Then Throw
             System.Windows.Forms.MessageBox.Show("And Error occured.  Please check entered information to ensure only numbers are entered. " & ex.Message)
             Exit Function
         End Try
@@ -481,7 +482,8 @@ Partial Public Class frmmain
             d = d / 39.37 * 100
             condwidth = condwidth / 39.37 * 100
 
-            twc = (t / Math.PI) * (Math.Log(10.87312731383618 / (Math.Sqrt((t / d) ^ 2 + (1 / Math.PI) / (condwidth / (t + 1.1)))) ^ 2))
+            ' Wheeler's thickness correction: (t/pi) ln(4e / sqrt((t/d)^2 + ((1/pi) / (w/t + 1.1))^2)).
+            twc = (t / Math.PI) * (Math.Log(10.87312731383618 / Math.Sqrt((t / d) ^ 2 + ((1 / Math.PI) / (condwidth / t + 1.1)) ^ 2)))
             ' The correction is scaled by the mean of 1 and 1/dk.
             twc = twc * ((1 + (1 / dk)) / 2)
             weff = condwidth + twc
@@ -490,7 +492,7 @@ Partial Public Class frmmain
             If condwidth / d <= 1 Then
 
                 ' In Visual Basic, / is floating-point division, so -1 / 2 is -0.5.
-                dkeff = (1 + (12 * d / condwidth)) ^ (-1 / 2) + 0.004 * (1 - (condwidth / d)) ^ 2
+                dkeff = (1 + (12 * d / condwidth)) ^ (-1 / 2) + 0.04 * (1 - (condwidth / d)) ^ 2
 
 
                 ' dk = 3 with a factor of 0.5 gives 2 + 1 * 0.5 = 2.5.
@@ -510,20 +512,24 @@ Partial Public Class frmmain
             ' These dispersion terms use freq as typed together with d in the converted units.
             FBHFcubed = 1 + 2.751 * (1 - ((Math.Exp(-(dk / 15.916) ^ 8))))
             G2 = 0.0363 * Math.Exp(-4.6 * condwidth / d) * (1 - (Math.Exp(-(freq * d / 3.87) ^ 4.97)))
-            G1 = 0.33622 * (1 - Math.Exp(-0.3442 * dk))
+            G1 = 0.33622 * (1 - Math.Exp(-0.03442 * dk))
             FBHF = 0.27488 + ((0.6315 + (0.525 / ((1 + 0.157 * freq * d) ^ 20))) * (condwidth / d)) - (0.065683 * Math.Exp(-8.7513 * condwidth / d))
             dke0 = FBHF * G1 * (((0.1844 + G2 * FBHFcubed) * (10 * freq * d)) ^ 1.5763)
             ' With dke0 = 0, dke equals dkeff. dke approaches dk as dke0 grows.
             dke = dk - (dk - dkeff) / (1 + dke0)
 
-            calc1 = ((14 + (8 / dkeff)) / 11) ^ 2 * (((4 * d) / weff) ^ 2)
-            calc1 = calc1 + (((1 + (1 / dkeff)) / 2) * 9.869604401089358)
+            ' Wheeler's impedance takes the substrate dk and the corrected width weff, with the
+            ' square root inside the logarithm.
+            calc1 = ((14 + (8 / dk)) / 11) ^ 2 * (((4 * d) / weff) ^ 2)
+            calc1 = calc1 + (((1 + (1 / dk)) / 2) * 9.869604401089358)
             calc1 = Math.Sqrt(calc1)
-            calc2 = (1 + ((4 * d) / condwidth) * (((14 + (8 / dkeff)) / 11)) * (4 * d / condwidth))
+            calc2 = (1 + ((4 * d) / weff) * ((((14 + (8 / dk)) / 11)) * (4 * d / weff) + calc1))
             calc2 = Math.Log(calc2)
-            ' For dkeff = 3 this is 377 / (2 * 1.414 * 3.1416 * 2), about 21.2.
-            calc3 = 377 / (2 * Math.Sqrt(2) * Math.PI * Math.Sqrt(dkeff + 1))
-            z = calc3 * calc2 + calc1
+            ' For dk = 3 this is 377 / (2 * 1.414 * 3.1416 * 2), about 21.2.
+            calc3 = 377 / (2 * Math.Sqrt(2) * Math.PI * Math.Sqrt(dk + 1))
+            z = calc3 * calc2
+            ' As in the field analysis, the impedance follows the frequency dependent dk.
+            z = z * Math.Sqrt(dke / dkeff)
 
 
             'begin summary if not in accordance with the synthesis setting
@@ -533,6 +539,7 @@ Partial Public Class frmmain
             summary = summary & " Conventional Microstrip, Solving using Kirschning and Jansen" & lfcr
             summary = summary & " Impedance = " & displaystring(z, 5) & " ohms" & lfcr
             summary = summary & " Effective dk = " & displaystring(dkeff, 5) & lfcr
+            summary = summary & " Freq. dependent effective dk = " & displaystring(dke, 6) & lfcr
             txtoutputaltmethod.Text = summary
 
         Catch ex As Exception

@@ -47,7 +47,7 @@ Partial Public Class frmmain
 
             Sr = 1 + 2.751 * (1 - Math.Exp(-(dk / 15.916) ^ 8))   '''dielectric constant dispersion
             Br = 0.0363 * Math.Exp(-4.6 * b / h) * (1 - Math.Exp(-(freq * h / 3.87) ^ 4.97))   '''substrate thickness dispersion
-            Ar = 0.33622 * (1 - Math.Exp(-0.3442 * dk))   ''Added April 2010
+            Ar = 0.33622 * (1 - Math.Exp(-0.03442 * dk))   ''Added April 2010
             a = 0.27488 + (0.6315 + 0.525 / (1 + 0.157 * freq * h) ^ 20) * (b / h) - 0.065683 * Math.Exp(-8.7513 * b / h)
             fn = a * Ar * ((0.1844 + (Br * Sr)) * (10 * freq * h)) ^ 1.5763
             ' x equals dkeff when fn = 0 and approaches dk as fn grows.
@@ -152,7 +152,7 @@ Partial Public Class frmmain
 
             Sr = 1 + 2.751 * (1 - Math.Exp(-(dk / 15.916) ^ 8))   '''dielectric constant dispersion
             Br = 0.0363 * Math.Exp(-4.6 * b / h) * (1 - Math.Exp(-(freq * h / 3.87) ^ 4.97))   '''substrate thickness dispersion
-            Ai = 0.33622 * (1 - Math.Exp(-0.3442 * dk))   ''Added April 2010
+            Ai = 0.33622 * (1 - Math.Exp(-0.03442 * dk))   ''Added April 2010
             a = 0.27488 + (0.6315 + 0.525 / (1 + 0.157 * freq * h) ^ 20) * (b / h) - 0.065683 * Math.Exp(-8.7513 * b / h)
             fn = a * Ai * ((0.1844 + (Br * Sr)) * (10 * freq * h)) ^ 1.5763
 
@@ -233,7 +233,7 @@ Partial Public Class frmmain
             delta = Math.Sqrt(1 / (pi * freq * mu * sigma))
             rs = 1 / (delta * sigma)
 
-            rdc = (1 / sigma * (w * t))
+            rdc = 1 / (sigma * (w * t))
             de = Math.Sqrt(2 * mu * sigma * freq * w * t)
             rg = (0.55 * rdc * Math.Sqrt(Math.PI / 2) * Math.Sqrt(t / w) * de * (1 - Math.Exp(-w / d / (1.2 * Math.PI))))
             rac = rs + rg
@@ -727,9 +727,9 @@ Partial Public Class frmmain
             Else
                 ' The numerator equals ef, so Qd = ef/(X13*E*df).
                 Qd = (1 + X13 * (E - 1)) / (X13 * E * P9)
-                ' The Qs combine as 1/Q0 = 1/Qd + 1/Qc.
-                Q0 = (Qd * Qc) / (Qd + Qc)
             End If
+            ' The Qs combine as 1/Q0 = 1/Qd + 1/Qc; a lossless dielectric leaves Q0 = Qc.
+            Q0 = (Qd * Qc) / (Qd + Qc)
             If (Q0 <= 0) Then
 
                 alpha = 0

@@ -179,7 +179,7 @@ Partial Public Class frmmain
 
 
             'Radiation loss of unterminated open line
-            alpharopen = (60 * ((2 * Math.PI * (d / 39.37)) / lamda0) ^ 2 * p)
+            alpharopen = (60 * ((2 * Math.PI * d) / lamda0) ^ 2 * p)
             alpharopen = Math.Abs(alpharopen)
 
 
@@ -395,6 +395,12 @@ Partial Public Class frmmain
                     dk = Double.Parse(txtdk.Text)
                     freq = Double.Parse(txtfreq.Text) 'this is in GHz
                     df = Double.Parse(txtdf.Text)
+                    ' As above, the covered design computes on the layer-3 entries.
+                    If designtype = "microcmwicovered" Then
+                        d = Double.Parse(cbocompositethk3.Text)
+                        dk = Double.Parse(txtcompositedk3.Text)
+                        df = Double.Parse(txtcompositedf3.Text)
+                    End If
                     '******************
                     'Microstrip Circuit Calculations
                     '*********************

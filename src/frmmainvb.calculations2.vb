@@ -73,13 +73,13 @@ Partial Public Class frmmain
             ' dk below 1 makes this Pow return NaN, and dk at or below 0.9 does the same in k5, so
             ' dk must be at least 1.
             P10 = 0.242 * Math.Pow(dk - 1, 0.55)
-            P11 = 0.6366 * (Math.Exp(-3.401 * F_over_B) - 1) * Math.Atan(1.263 * Math.Pow(W_over_H / 3, 1.6298))
+            P11 = 0.6366 * (Math.Exp(-0.3401 * F_over_B) - 1) * Math.Atan(1.263 * Math.Pow(W_over_H / 3, 1.6298))
             P12 = P9 + (1 - P9) / (1 + 1.183 * Math.Pow(W_over_H, 1.376))
             P13 = 1.695 * P10 / (0.414 + 1.605 * P10)
             P14 = 0.8928 + 0.10722 * (1 - Math.Exp(-0.42 * Math.Pow(F_over_B / 20, 3.215)))
             ' Abs keeps the base of the 1.5763 power non-negative. Math.Pow of a negative base
             ' with a non-integer exponent returns NaN.
-            P15 = Math.Abs(1 - 0.8928 * (1 + P11) * P12 * Math.Exp(-P13 * Math.Pow(S_over_H, 1.092)))
+            P15 = Math.Abs(1 - 0.8928 * (1 + P11) * P12 * Math.Exp(-P13 * Math.Pow(S_over_H, 1.092)) / P14)
             Fe = P1 * P2 * Math.Pow((P3 * P4 + 0.1844 * P7) * F_over_B, 1.5763)
             Fo = P1 * P2 * Math.Pow((P3 * P4 + 0.1844) * F_over_B * P15, 1.5763)
 
@@ -203,7 +203,7 @@ Partial Public Class frmmain
             Q14 = 1 + 1.203 * Math.Pow((dk / 15), 4) / (1 + Math.Pow((dk / 15), 4))
 
             calc1 = 1 + 0.41 * Math.Pow((F_over_B / 15), 3) * Math.Pow(W_over_H, 2 / Q13)
-            Q15 = 1.887 * Math.Exp(-1.5 * Math.Pow(S_over_H, 0.84)) * Math.Pow(S_over_H, Q14)
+            Q15 = 1.887 * Math.Exp(-1.5 * Math.Pow(S_over_H, 0.84)) * Math.Pow(S_over_H, Q14) / calc1
             Q16 = Q15 * (1 + 9 / (1 + 0.403 * Math.Pow((dk - 1), 2)))
 
             calc1 = 1 - Math.Exp(-1.47 * Math.Pow(W_over_H / 7, 0.672))
@@ -217,7 +217,7 @@ Partial Public Class frmmain
             Q20 = Q19 * (0.09 + 1 / (1 + 0.1 * Math.Pow(dk - 1, 2.7)))
 
             ' Abs likewise keeps Q21 non-negative before it is raised to 4.524 in Rz4.
-            Q21 = Math.Abs(1 - 42.54 * Math.Pow(S_over_H, 0.133) * Math.Exp(-0.812) * S_over_H * Math.Pow(W_over_H, 2.5) / (1 + 0.033 * _
+            Q21 = Math.Abs(1 - 42.54 * Math.Pow(S_over_H, 0.133) * Math.Exp(-0.812 * S_over_H) * Math.Pow(W_over_H, 2.5) / (1 + 0.033 * _
             Math.Pow(W_over_H, 2.5)))
 
             Q27 = 0.4 * Math.Pow(S_over_H, 0.84) * (1 + (2.5 * Math.Pow((dk - 1), 1.5) / _

@@ -169,4 +169,54 @@ Public Class CoplanarMicrostripTests
                        Assert.InRange(mm, 100, 200)
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub MicrostripModelsTabFormulas()
+        UI.Program(Sub(f)
+                       UI.OpenPalette(f)
+                       f.TabControl1.SelectedTab = f.tab2dlaplace
+                       ' Kirschning and Jansen on the default line agrees with the main screen's 62.00 ohm.
+                       f.cmdkandj.PerformClick()
+                       Assert.InRange(UI.Number(f.txtoutputaltmethod.Text, "Impedance ="), 61.75, 62.25)
+                       ' At 20 GHz both dispersion models leave 1 / (1 + 0.250) of dk - effective dk.
+                       f.txtfreqaltmethod.Text = "20"
+                       For Each b In {f.cmdkandj, f.cmdfield}
+                           b.PerformClick()
+                           Dim r = f.txtoutputaltmethod.Text
+                           Dim ratio = (3.66 - UI.Number(r, "Freq. dependent effective dk =")) / (3.66 - UI.Number(r, " Effective dk ="))
+                           Assert.Equal(0.8, ratio, 2)
+                       Next
+                       f.cmdkandj.PerformClick()
+                       Assert.InRange(UI.Number(f.txtoutputaltmethod.Text, "Impedance ="), 63.5, 64)
+                       ' A strip half as wide as the substrate: (1 + 24)^-1/2 + 0.04 * 0.25 = 0.21.
+                       f.txtconductoraltmethod.Text = "0.015"
+                       f.cmdkandj.PerformClick()
+                       Assert.Equal(2.33 + 1.33 * 0.21, UI.Number(f.txtoutputaltmethod.Text, " Effective dk ="), 3)
+                       ' The DC resistance of the strip halves when it is twice as wide.
+                       f.cmdfield.PerformClick()
+                       Dim narrow = f.rdc
+                       f.txtconductoraltmethod.Text = "0.030"
+                       f.cmdfield.PerformClick()
+                       Assert.Equal(0.5, f.rdc / narrow, 6)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MicrostripSynthesisOnALosslessDielectric()
+        UI.Program(Sub(f)
+                       f.txtdf.Text = "0"
+                       Dim r = UI.Calculate(f, f.ConventionalToolStripMenuItem1, f.optsynthesiswidth)
+                       Assert.Equal(UI.Number(r, "Conductor Q Factor is"), UI.Number(r, "Total Q Factor for transmission line is"), 0)
+                       Assert.True(UI.Number(r, "Conductor loss is =") > 0)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CoupledCoplanarSynthesisStopsAtABadFrequency()
+        UI.Program(Sub(f)
+                       f.txtfreq.Text = "x"
+                       UI.Calculate(f, f.EdgeCoupledConductorBackedToolStripMenuItem, f.optsynthesiswidth)
+                       Assert.Single(UI.Errors())
+                   End Sub)
+    End Sub
 End Class
