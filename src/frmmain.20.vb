@@ -10,6 +10,7 @@ Partial Public Class frmmain
 
     'This sub calculates the reflection coeffieint, VSWR, and mismatch loss based on  the selected input variable
     Private Sub cmdcalcvswr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcalcvswr.Click
+        Try
         Dim inpt As Double = Double.Parse(txtvswr.Text)
         Dim reflect As Double
         Dim lossrtn As Double
@@ -54,8 +55,6 @@ Partial Public Class frmmain
         txtreturn.Text = Str(lossrtn)
         txtmismatch.Text = Str(loss)
         txtvswranswer.Text = VSWR
-
-        Try
 
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message)

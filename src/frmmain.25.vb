@@ -194,7 +194,9 @@ Partial Public Class frmmain
             ' The loop folds the result into (0, 360]: 1.25 wavelengths gives 450, which becomes
             ' 90. An exact multiple ends at 360, not 0.
             phasedelay = 360 * condlength * 39.37 / (wavelengthprev * 39.37) 'phase delay
-            Do Until phasedelay <= 360
+            ' At zero frequency the wavelength is 0 and the phase infinite, which no subtraction
+            ' reduces.
+            Do Until phasedelay <= 360 Or Double.IsInfinity(phasedelay)
                 phasedelay = phasedelay - 360
             Loop
             summary = summary & " Phase Delay = " & displaystring(phasedelay, 6) & " degrees" & lfcr & lfcr
@@ -319,7 +321,7 @@ Partial Public Class frmmain
             'Eqn Error: #:6.41-2b
             calc1 = Math.Tanh(3.141592653589793 * wprev / (4 * t2nprev))
             calc2 = Math.Tanh(3.141592653589793 * (wprev + 2 * sprev) / (4 * t2nprev))
-            k_m = calc1 / calc2
+            k_e = calc1 / calc2
 
             'Eqn Error: #:6.41-2c
             'calculation of k_m
@@ -329,7 +331,10 @@ Partial Public Class frmmain
 
 
             'Eqn Error: #:6.41-3
-            kp = Math.Sqrt((1 - k_e))
+            ' The complementary moduli k' = sqrt(1 - k^2) of k_e, k and k_m.
+            kp = Math.Sqrt((1 - k_e ^ 2))
+            k_p = Math.Sqrt(1 - k ^ 2)
+            kp_m = Math.Sqrt(1 - k_m ^ 2)
 
             'Eqn Error: #:6.41-4a
             'eetransverse
@@ -470,7 +475,7 @@ Partial Public Class frmmain
 
         'width correction for the conductor thickness
         part1 = (0.3183098861837907 / (wheelerw / wheelert + 1.1)) ^ 2
-        deltawprev = wheelert / 3.141592653589793 * Math.Log(10.87312731383618 / Math.Sqrt((wheelert / wheelerh) ^ 2 + part1 ^ 2))
+        deltawprev = wheelert / 3.141592653589793 * Math.Log(10.87312731383618 / Math.Sqrt((wheelert / wheelerh) ^ 2 + part1))
 
         ' The thickness correction is scaled by (1 + 1/dk)/2, so dk = 1 keeps all of deltawprev
         ' and a large dk approaches half of it.

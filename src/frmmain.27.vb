@@ -2,12 +2,15 @@ Partial Public Class frmmain
     Inherits System.Windows.Forms.Form
 
     Private Sub cmdconvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdconvert.Click
+        Dim ex As Exception
+        ' The files and boxes are read inside the Try, so a missing .prn file or a bad number is
+        ' reported by the handler at the end.
+        Try
         Dim lines2inch As String()
         Dim lines6inch As String()
         Dim foundstartpoint, delta, lsignal As Double
         Dim counter2 As Integer
         Dim reader2inch As IO.TextReader = New IO.StreamReader("./2inchphase.prn")
-        Dim reader6inch As IO.TextReader = New IO.StreamReader("./6inchphase.prn")
         Dim dataslength, countdates As Integer
         Dim phase0, lengthdiff, localdelta As Double
         Dim summary, summarycommatxt As String
@@ -15,12 +18,14 @@ Partial Public Class frmmain
         Dim counter As Integer
         Dim phaselengthdkcalc, phase2 As Double
         Dim text2inch, text6inch As String
+        ' Each file is closed before the next is opened, so a missing one leaves none open.
+        text2inch = reader2inch.ReadToEnd()
+        reader2inch.Close()
+        Dim reader6inch As IO.TextReader = New IO.StreamReader("./6inchphase.prn")
+        text6inch = reader6inch.ReadToEnd()
+        reader6inch.Close()
         ' Creating this writer creates or empties phaselengthdk.txt.
         Dim wftemp As IO.TextWriter = New IO.StreamWriter("./phaselengthdk.txt")
-        text2inch = reader2inch.ReadToEnd()
-        text6inch = reader6inch.ReadToEnd()
-        reader2inch.Close()
-        reader6inch.Close()
         wftemp.Close()
         ' The lists hold only this run's rows.
         freqphaselengthdk.Clear()
@@ -36,7 +41,6 @@ Partial Public Class frmmain
         Dim alinedatascounter2 As Integer
         Dim echarray6() As String
         Dim counter2a, counter2b, counter2c, counter2d, counter6a, counter6b, counter6c, loopsafetystopphaselengthdk As Integer
-        Dim ex As Exception
         ' CChar keeps only the first character of lfcr, so any second line-ending character stays
         ' at the start of each line.
         lines2inch = text2inch.Split(CChar(lfcr))
@@ -48,8 +52,6 @@ Partial Public Class frmmain
         c = 299792458.0
         phase0 = 0
         foundstartpoint = 0
-        ' These parses and the two file readers sit before the Try, so a bad number or a missing
-        ' .prn file is not reported by the handler below.
         lsignal = Double.Parse(txtphaselengthdk.Text)
         delta = 0.001
         phaselengthdkcalc = 0
@@ -65,7 +67,6 @@ Partial Public Class frmmain
         ' Converts the length difference from inches to metres to match c in m/s. Example: 4 in /
         ' 39.37 = 0.1016 m.
         lengthdiff = lengthdiff / 39.37
-        Try
             ' Skips the first two lines and the last, which hold no data. Frequencies come only
             ' from the 2-inch file, so both files must list the same frequency points in the same
             ' order.

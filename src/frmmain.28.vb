@@ -260,8 +260,10 @@ Partial Public Class frmmain
     End Sub
 
     Private Sub cmdconvertstriplinephase_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdconvertstriplinephase.Click
+        ' The files and boxes are read inside the Try, so a missing .prn file or a bad number is
+        ' reported by the handler at the end.
+        Try
         Dim Reader As TextReader = New StreamReader("./2inchphase.prn")
-        Dim Reader2 As TextReader = New StreamReader("./6inchphase.prn")
         Dim phasearray2inch As String()
         Dim phasearray6inch As String()
         Dim numberofphasevalues, pcnt, i As Integer
@@ -274,12 +276,14 @@ Partial Public Class frmmain
         Dim phase2inchstr, phase6inchstr As String
         Dim phaseanglein As Double
         Dim pi, approxmatepermittivity As Double
-        Dim MyWrite As TextWriter = New StreamWriter("./phaselengthdk.txt")
         Dim cp As Double
+        ' Each file is closed before the next is opened, so a missing one leaves none open.
         phase2inchstr = Reader.ReadToEnd
-        phase6inchstr = Reader2.ReadToEnd
         Reader.Close()
+        Dim Reader2 As TextReader = New StreamReader("./6inchphase.prn")
+        phase6inchstr = Reader2.ReadToEnd
         Reader2.Close()
+        Dim MyWrite As TextWriter = New StreamWriter("./phaselengthdk.txt")
         MyWrite.Close()
         ' The lists hold only this run's rows.
         freqphaselengthdk.Clear()
@@ -321,7 +325,6 @@ Partial Public Class frmmain
         deltalenght = Double.Parse(txtstripphaselengthdiff.Text) 'difference in length between two phase settings (2 and 6 inches)
         ' 39.37 inches per metre, so the length difference is in metres from here on.
         deltalenght = deltalenght / 39.37
-        Try
 
             ' Index 2 skips two header lines, and the upper bound drops the last split piece, the
             ' empty piece after a trailing separator. The 6-inch loop uses the 2-inch count, so

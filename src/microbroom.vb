@@ -25,5 +25,6 @@ Public Class graphicscircle
     Public Overrides Sub draw(ByVal graphics As System.Drawing.Graphics)
         Dim brush As New System.Drawing.SolidBrush(color)
         graphics.FillEllipse(brush, rectangle)
+        brush.Dispose()
     End Sub
 End Class

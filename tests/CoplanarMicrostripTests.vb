@@ -198,6 +198,14 @@ Public Class CoplanarMicrostripTests
                        f.txtconductoraltmethod.Text = "0.030"
                        f.cmdfield.PerformClick()
                        Assert.Equal(0.5, f.rdc / narrow, 6)
+                       ' Without dispersion Kirschning and Jansen is Wheeler's formula, also for 5 mil copper.
+                       f.txtfreqaltmethod.Text = "0"
+                       f.txtcopperaltmethod.Text = "0.005"
+                       f.txtconductoraltmethod.Text = "0.01"
+                       f.cmdwheeler.PerformClick()
+                       Dim wheeler = UI.Number(f.txtoutputaltmethod.Text, "Impedance =")
+                       f.cmdkandj.PerformClick()
+                       Assert.InRange(UI.Number(f.txtoutputaltmethod.Text, "Impedance =") - wheeler, -0.2, 0.2)
                    End Sub)
     End Sub
 

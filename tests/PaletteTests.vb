@@ -26,6 +26,11 @@ Public Class PaletteTests
                        Assert.Equal(28.87, UI.Number(r, "ZQ ="), 2)
                        Assert.Equal(0.2083, UI.Number(r, "DS ="), 4)
                        Assert.Equal(0.3864, UI.Number(r, "LS ="), 4)
+                       ' The double stubs sit d1 from the load: moved there, this load has no solution.
+                       Assert.Contains("Double stub matching L1", r)
+                       f.txtd1.Text = "0.1"
+                       f.Button2.PerformClick()
+                       Assert.Contains("Value of D1 changed to  .35", f.txtmatched.Text)
                        f.txtmatchr.Text = "50"
                        f.txtmatchx.Text = "0"
                        f.Button2.PerformClick()
@@ -52,6 +57,9 @@ Public Class PaletteTests
                        f.txtvswr.Text = "1.5"
                        f.cmdcalcvswr.PerformClick()
                        Assert.Contains("Reflection Coefficient must be between 0 and 1", UI.Messages)
+                       f.txtvswr.Text = ""
+                       f.cmdcalcvswr.PerformClick()
+                       Assert.Contains(UI.Messages, Function(m) m.StartsWith("Error: "))
                    End Sub)
     End Sub
 
@@ -82,10 +90,19 @@ Public Class PaletteTests
                        Press(f, f.tabcoveredmicro, f.Button12)
                        Assert.InRange(UI.Number(f.txtcoveredmicro.Text, "Impedance ="), 50, 70)
                        Assert.Equal(1.8, UI.Number(f.txtcoveredmicro.Text, "Phase Velocity =") / 10 ^ 8, 1)
+                       f.txtcoveredfreq.Text = "0"
+                       f.txtcoveredmicro.Text = ""
+                       f.Button12.PerformClick()
+                       Assert.InRange(UI.Number(f.txtcoveredmicro.Text, "Impedance ="), 50, 70)
                        Press(f, f.tabpaired, f.cmdpaired)
                        Assert.InRange(UI.Number(f.txtpaired.Text, "Characteristic Impedance ="), 30, 70)
                        Press(f, f.tabbroadcoplanar, f.cmdcpwbroad)
                        Assert.InRange(UI.Number(f.txtcpwbroad.Text, "Odd Mode Impedance ="), 20, 60)
+                       ' Two layers of equal thickness weigh the same in the odd mode: dk (2.2 + 10.2) / 2.
+                       f.txtcwpbroaddk1.Text = "2.2"
+                       f.txtcpwbroaddk2.Text = "10.2"
+                       f.cmdcpwbroad.PerformClick()
+                       Assert.Equal(6.2, UI.Number(f.txtcpwbroad.Text, "Odd Mode Effective dk ="), 2)
                    End Sub)
     End Sub
 
@@ -163,6 +180,22 @@ Public Class PaletteTests
                            Assert.All(Rows(r), Sub(row) Assert.Equal(10.2, row(1), 1))
                            Assert.Equal(10.2, CDbl(r.Split(CChar(vbLf)).Last()), 1)
                        Next
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PhaseLengthReportsMissingFilesAndBadValues()
+        UI.Program(Sub(f)
+                       For Each bad In {False, True}
+                           If bad Then
+                               WritePhaseFiles(2.5)
+                               f.txtphaselengthdk.Text = "x"
+                               f.txtstripphasedk.Text = "x"
+                           End If
+                           Press(f, f.Tabmicrophaselength, f.cmdconvert)
+                           Press(f, f.Tabstriplinephase, f.cmdconvertstriplinephase)
+                       Next
+                       Assert.Equal(4, UI.Errors().Where(Function(m) m.StartsWith("An Error occured while reading data from phase length file")).Count())
                    End Sub)
     End Sub
 End Class
