@@ -142,6 +142,8 @@ Partial Public Class frmmain
             objWriter.Close()
             ''------------------------------------------------------------------------------
         Catch ex As Exception
+            fileReader.Close()
+            objWriter.Close()
             MessageBox.Show("An Error occured while reading data from material file. " + ex.Message)
         End Try
     End Sub
@@ -516,8 +518,11 @@ Partial Public Class frmmain
                 End If
             Next
 
-            ' The flag lets this default be the one copper choice that cbocopper's handler replaces.
+            ' The flag lets this first copper choice be the one that cbocopper's handler replaces
+            ' with the laminate default.
             materialchanged = True
+            cbocopper.DroppedDown = True
+            cbocopper.Text = cbocopper.Items(0)
             ' These laminates default to copper entry 4 and roughness(4), the others to entry 0;
             ' the listed ones need at least five copper and roughness entries.
             If (txtmaterial.Text = "RT/duroid 5870") Or (txtmaterial.Text = "RT/duroid 5880") Or (txtmaterial.Text = "RT/duroid 6002") Or (txtmaterial.Text = "RT/duroid 6006") Or (txtmaterial.Text = "RT/duroid 6010LM") Or (txtmaterial.Text = "RT/duroid 6202") Then
@@ -529,12 +534,6 @@ Partial Public Class frmmain
                 rms = main.materiallist(materialindex).roughness(0)
                 txtroughness.Text = Str(rms)
             End If
-
-            ' This runs after the roughness was chosen, so txtroughness keeps the value picked
-            ' above.
-            cbocopper.DroppedDown = True
-            cbocopper.Text = cbocopper.Items(0)
-
 
             ' A new material resets the conductor to copper.
             cboconductortype.Text = "Copper"

@@ -19,8 +19,8 @@ Partial Public Class frmmain
         '   Unit Change Section
         '---------
         Dim valleng, valsub, qq As Integer
-        Dim valcon, s3 As Integer
-        Dim copp, wi, le, tempy, tempthksub, rwi, tempythirds As Double
+        Dim s3 As Integer
+        Dim valcon, copp, wi, le, tempy, tempthksub, rwi, tempythirds As Double
         Dim valend As Integer
         Dim datv As Double
 
@@ -107,7 +107,7 @@ Partial Public Class frmmain
                 cbocompositethk2.Items.Clear()
                 cbocompositethk2.Text = ""
                 cbocompositethk2.Items.Add("0.076")
-                cbocompositethk2.Items.Add("0.0091")
+                cbocompositethk2.Items.Add("0.091")
                 cbocompositethk2.Items.Add("0.102")
                 cbocompositethk2.Items.Add("0.193")
                 cbocompositethk2.Items.Add("0.203")
@@ -118,7 +118,7 @@ Partial Public Class frmmain
                 cbocompositethk3.Text = tempy / 39.37 * 1000
                 tempythirds = Double.Parse(cbosubstratethickness.Text) / 39.37 * 1000
             End If
-            valcon = CInt(Double.Parse(cbosubstratethickness.Text))
+            valcon = Double.Parse(cbosubstratethickness.Text)
             copp = Double.Parse(txtcopper.Text)
 
             ' The first material whose name matches wins (Exit For). The composite loops below
@@ -297,19 +297,19 @@ Partial Public Class frmmain
 
             ' For a listed material, the copper choice goes back to the first entry. For
             ' "Unknown", the values read before the switch are rescaled, and they overwrite what
-            ' the Select Case above just wrote to txtcopper.
+            ' the Select Case above just wrote to txtcopper. Copper is in inches or micrometres.
             If txtmaterial.Text <> "Unknown" Then
                 cbocopper.DroppedDown = True
                 cbocopper.Text = cbocopper.Items(0)
                 cbocopper.DroppedDown = False
             Else
                 If optenglish.Checked Then
-                    datv = copp * 39.37 / 1000
-                    txtcopper.Text = displaystring(datv, 5)
+                    datv = copp * 39.37 / 1000000
+                    txtcopper.Text = displaystring(datv, 7)
                     datv = valcon * 39.37 / 1000
                     cbosubstratethickness.Text = displaystring(datv, 5)
                 Else
-                    datv = copp / 39.37 * 1000
+                    datv = copp / 39.37 * 1000000
                     txtcopper.Text = displaystring(datv, 5)
                     datv = valcon / 39.37 * 1000
                     cbosubstratethickness.Text = displaystring(datv, 5)
@@ -417,7 +417,10 @@ Partial Public Class frmmain
         Dim val As Integer
         Dim val2 As Integer
         ' Both branches reload the material list the same way. They differ only in the
-        ' competitivematerials flag, which is set before readarrayfile is called.
+        ' competitivematerials flag, which is set before readarrayfile is called. The composite
+        ' lists are refilled with it, so each name is listed once.
+        cbocomposite1.Items.Clear()
+        cbocomposite3.Items.Clear()
         If chkcompetitivematerials.Checked = True Then
             ' The list view is cleared before reloading so entries are not repeated.
             lsvmaterial.Items.Clear()

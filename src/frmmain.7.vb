@@ -362,6 +362,7 @@ Partial Public Class frmmain
 			sw.Close() 'close file
 			
 		Catch ex As Exception
+			sw.Close()
 			MessageBox.Show("An Error occured while writting data to material file. " & ex.Message)
 		End Try
 		

@@ -6,6 +6,9 @@ Public Class OptionsMaterialsTests
                        Assert.Equal("RT/duroid 5880", f.txtmaterial.Text)
                        Assert.Equal(2.2, CDbl(f.txtdk.Text))
                        Assert.Equal(0.0009, CDbl(f.txtdf.Text))
+                       ' This laminate's default foil is entry 4, with its own roughness.
+                       Assert.Equal("1/2oz RLD", f.cbocopper.Text)
+                       Assert.Equal(0.3, CDbl(f.txtroughness.Text))
                        Assert.Equal(7, f.cbosubstratethickness.Items.Count)
                        Assert.Equal(7, f.cbocopper.Items.Count)
                        Assert.Contains("Using  .031 inch RT/duroid", UI.Calculate(f, Nothing))
@@ -30,6 +33,7 @@ Public Class OptionsMaterialsTests
                        Dim z = UI.Number(UI.Calculate(f, Nothing), "Impedance =")
                        f.optmetric.Checked = True
                        Assert.Equal(0.762, CDbl(f.cbosubstratethickness.Text))
+                       Assert.Equal(0.0036 * 25.4, CDbl(f.cbocompositethk2.Items(1)), 2)
                        Assert.Equal(z, UI.Number(UI.Calculate(f, Nothing), "Impedance ="), 0)
                        f.optenglish.Checked = True
                        Assert.Equal(z, UI.Number(UI.Calculate(f, Nothing), "Impedance ="), 0)
