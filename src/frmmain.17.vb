@@ -439,8 +439,8 @@ Partial Public Class frmmain
 
         Catch ex As Exception
             ' Any parse or math exception ends here; fields after the failing step are not
-            ' updated.
-            MessageBox.Show("An Error occured.  Please check entered values to be numbers only. " & ex.Message)
+            ' updated. The synthesis that calls this shows the message once and stops its search.
+            Throw
         End Try
 
     End Function

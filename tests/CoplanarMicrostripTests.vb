@@ -220,11 +220,14 @@ Public Class CoplanarMicrostripTests
     End Sub
 
     <Fact>
-    Public Sub CoupledCoplanarSynthesisStopsAtABadFrequency()
+    Public Sub SynthesisStopsAtABadFrequency()
         UI.Program(Sub(f)
                        f.txtfreq.Text = "x"
-                       UI.Calculate(f, f.EdgeCoupledConductorBackedToolStripMenuItem, f.optsynthesiswidth)
-                       Assert.Single(UI.Errors())
+                       For Each menu In {f.EdgeCoupledConductorBackedToolStripMenuItem, f.ConventionalToolStripMenuItem1}
+                           UI.Messages.Clear()
+                           UI.Calculate(f, menu, f.optsynthesiswidth)
+                           Assert.Single(UI.Errors())
+                       Next
                    End Sub)
     End Sub
 End Class
