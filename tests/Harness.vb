@@ -17,19 +17,26 @@ Public Module UI
     Private Sub StartThread()
         If host IsNot Nothing Then Return
         Dim ready As New ManualResetEvent(False)
+        Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
-                                host = New Control()
-                                host.CreateControl()
-                                closer = New Windows.Forms.Timer With {.Interval = 50}
-                                AddHandler closer.Tick, AddressOf CloseModal
-                                closer.Start()
+                                Try
+                                    host = New Control()
+                                    host.CreateControl()
+                                    closer = New Windows.Forms.Timer With {.Interval = 50}
+                                    AddHandler closer.Tick, AddressOf CloseModal
+                                    closer.Start()
+                                Catch ex As Exception
+                                    failure = ex
+                                    host = Nothing
+                                End Try
                                 ready.Set()
-                                Application.Run()
+                                If failure Is Nothing Then Application.Run()
                             End Sub)
         t.IsBackground = True
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         ready.WaitOne()
+        If failure IsNot Nothing Then Throw New Exception("The UI thread did not start", failure)
     End Sub
 
     Private Sub CloseModal(sender As Object, e As EventArgs)
