@@ -272,7 +272,7 @@ Partial Public Class frmmain
         End Try
     End Sub
 
-    Private Sub txtcompositedk1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtcompositedk1.Validated
+    Private Sub txtcompositedk1_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtcompositedk1.Validated
 
         Dim result As Integer
         Dim calc0 As Double
