@@ -1,6 +1,3 @@
-Imports System.ComponentModel
-Imports Microsoft.VisualBasic.DateAndTime
-
 Partial Public Class frmmain
     Inherits System.Windows.Forms.Form
 

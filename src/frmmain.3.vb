@@ -1,7 +1,3 @@
-Imports System.Math
-Imports VB = Microsoft.VisualBasic
-
-
 Partial Public Class frmmain
     Inherits System.Windows.Forms.Form
 

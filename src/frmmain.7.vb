@@ -1,7 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
-Imports Microsoft.Win32
 Partial Public Class frmmain
 	Inherits System.Windows.Forms.Form
 	

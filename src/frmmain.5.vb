@@ -1,8 +1,0 @@
-Imports System.Drawing.Printing
-Partial Public Class frmmain
-    Inherits System.Windows.Forms.Form
-
-#Region " Windows Form Designer generated code "
-
-#End Region
-End Class

@@ -1,4 +1,0 @@
-Partial Public Class frmmain
-    Inherits System.Windows.Forms.Form
-
-End Class
