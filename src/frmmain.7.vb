@@ -201,10 +201,9 @@ Partial Public Class frmmain
 	End Sub
 	
 	''' <summary>
-	''' Shows the notice, loads the materials and sets the default design state. No return value is
-	''' assigned, so a caller gets Nothing.
+	''' Shows the notice, loads the materials and sets the default design state.
 	''' </summary>
-	Public Function StartProgram() As Object
+	Public Sub StartProgram()
 		
 		'Will start the program after license is accepted
 		Dim i As Integer
@@ -306,7 +305,7 @@ Partial Public Class frmmain
 		lblunitinmm7.Text = "in."
 		lblunitinmm8.Text = "in."
 		
-	End Function
+	End Sub
 	
 	''' <summary>
 	''' Writes main.materiallist back to materials.txt, replacing the file, with one record per
