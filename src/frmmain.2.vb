@@ -5,6 +5,11 @@ Partial Public Class frmmain
 
     Public pi As Double = 3.141592653589793
     Public z As Double = 0
+    ''' <summary>
+    ''' iteration is an Integer, so it counts whole steps only and starts at 50. Incrementing it past
+    ''' Integer.MaxValue throws OverflowException, because overflow checking is on by default in
+    ''' Visual Basic.
+    ''' </summary>
     Public iteration As Integer = 50
     Public c As Double = 2.998 * 10 ^ 8
     Public sigma As Double = 5.813 * 10 ^ 7
@@ -18,9 +23,17 @@ Partial Public Class frmmain
     Public tempt As Double = 0
     Public graphs As Boolean = False
     Public acn As Double = 0, acw As Double = 0
+    ''' <summary>
+    ''' loopsafetystop is an Integer that starts at 0. Anything compared against it reads 0 until
+    ''' code assigns it a value.
+    ''' </summary>
     Public loopsafetystop As Integer = 0
     Public mode As Double = 0
     Public licensepasscode As String = ""
+    ''' <summary>
+    ''' tipofbutton is created with the form. A ToolTip is a component, so each new one assigned
+    ''' here leaves the previous instance in place until it is disposed.
+    ''' </summary>
     Public tipofbutton As New ToolTip
     Public unitenglish As Boolean = True
     Public materialindex As Integer = 0

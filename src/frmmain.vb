@@ -251,23 +251,18 @@ Partial Public Class frmmain
     Public b As Double
     Public t As Double
     Public d As Double
+    Public rdc As Double
+    Public rac As Double
     ''' <summary>
     ''' objListViewItem is a reference and stays Nothing until an item is assigned, so using a
     ''' member on it before that throws NullReferenceException.
     ''' </summary>
-    Public rdc As Double
-    Public rac As Double
     Public objListViewItem As ListViewItem
     Public zideal As Double
     Public zlow1 As Double
     Public zlow2 As Double
     Public zlow3 As Double
     Public zlow4 As Double
-    ''' <summary>
-    ''' iteration is an Integer, so it counts whole steps only and starts at 0. Incrementing it past
-    ''' Integer.MaxValue throws OverflowException, because overflow checking is on by default in
-    ''' Visual Basic.
-    ''' </summary>
     Public zhigh1 As Double
     Public zhigh2 As Double
     Public zhigh3 As Double
@@ -291,13 +286,12 @@ Partial Public Class frmmain
     Public rg As Double
     Public delta As Double
     Public df As Double
-    ''' <summary>
-    ''' These strings are Nothing until assigned. The &amp; operator treats Nothing as a zero-length
-    ''' string, so concatenating onto summary works on first use, but calling a String member such
-    ''' as Length on an unassigned one throws NullReferenceException. listinfo, like
-    ''' objListViewItem, is Nothing until assigned.
-    ''' </summary>
     Public trapcorrection As Double
+    ''' <summary>
+    ''' designtype and tradename are Nothing until assigned. The &amp; operator treats Nothing as a
+    ''' zero-length string, but calling a String member such as Length on an unassigned one throws
+    ''' NullReferenceException.
+    ''' </summary>
     Public designtype As String
     Public rms As Double
     ''' <summary>
@@ -313,20 +307,14 @@ Partial Public Class frmmain
     Public thermalcond As Double
     Public WattsRF As Double
     Public RFdToverkW As Double
-    ''' <summary>
-    ''' loopsafetystop is an Integer that starts at 0 like every other numeric field here. Anything
-    ''' compared against it reads 0 until code assigns it a value.
-    ''' </summary>
     Public phasedelay As Double
     Public condlength As Double
     Public resonantfreq As Double
     Public powerfactor As Double
+    Public tradename As String
     ''' <summary>
-    ''' tipofbutton is Nothing until a ToolTip is created and assigned. A ToolTip is a component, so
-    ''' each new one assigned here leaves the previous instance in place until it is disposed.
     ''' materialchanged starts False.
     ''' </summary>
-    Public tradename As String
     Public materialchanged As Boolean
     ''' <summary>
     ''' grapharray is Nothing until an array is allocated. Reading its Length or an element before
