@@ -6,7 +6,7 @@ Partial Public Class frmmain
     ''' Runs on Validated, not TextChanged, so the lookup happens once the user leaves the field.
     ''' The thickness read into x first is the target of the nearest-thickness search further down.
     ''' </summary>
-    Private Sub txtcompositedk3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtcompositedk3.Validated
+    Private Sub txtcompositedk3_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtcompositedk3.Validated
         Dim a, i As Integer
         Dim strmaterial As String
         Dim x As Double
