@@ -15,7 +15,6 @@ Partial Public Class frmmain
         Dim result As Integer
         Dim i As Integer
         Dim j As Integer
-        Dim test As String
         Dim checkthickness As Double
 
         Try
@@ -50,7 +49,7 @@ Partial Public Class frmmain
 
                         'Load Thickness combo boxes
                         For i = 0 To materiallist(j).thickness.Length - 1
-                            If Not materiallist(j).thickness(i) = 0 And Not materiallist(j).thickness(i) = 0 Then
+                            If Not materiallist(j).thickness(i) = 0 Then
                                 cbosubstratethickness.Items.Add(materiallist(j).thickness(i))
                             End If
                         Next i
@@ -61,8 +60,7 @@ Partial Public Class frmmain
                         Next i
                         Me.cbosubstratethickness.Text = Str(materiallist(j).thickness(0))
                         'find the copper thickness of the material
-                        test = txtmaterial.Text
-                        Select Case test
+                        Select Case txtmaterial.Text
                             Case "RT/duroid 5870", "RT/duroid 5880", "RT/duroid 6002", "RT/duroid 6006", "RT/duroid 6010LM", "RT/duroid 6202"
                                 'load 3 oz copper
                                 cbocopper.Text = cbocopper.Items(4)
