@@ -450,7 +450,7 @@ Partial Public Class frmmain
     ''' it is within 0.1 ohm. Each stage stops after 1000 passes. A wider strip lowers zodd, so
     ''' the width goes down while zodd is below the target and up otherwise.
     ''' </summary>
-    Function stripedgecoupledsynwidth(ByVal blar As Double) As Double
+    Function stripedgecoupledsynwidth(ByVal mwicalc As Double) As Double
 
         Dim rtn As Double
         Dim wo As Double
