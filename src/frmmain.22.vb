@@ -129,26 +129,13 @@ Partial Public Class frmmain
     ''' matching synthesis option is checked.
     ''' </summary>
     Function stripedgecoupled(ByVal stripedge As Double) As Double
-        Dim Y As Double
         Dim khp As Double
-        Dim Ai As Double
-        Dim Aie As Double
-        Dim Aio As Double
-        Dim K As Double
-        Dim Kp As Double
-        Dim Ko As Double
         Dim Kop As Double
-        Dim i As Integer
         Dim Zi As Double
         Dim Zio As Double
         Dim cff As Double
         Dim Rsurf As Double
         Dim sigmainch As Double
-        Dim Z As Double
-        Dim summ1 As Double
-        Dim calc1 As Double
-        Dim calc2 As Double
-        Dim calc3 As Double
 
         Try
             'Get properties
@@ -452,7 +439,6 @@ Partial Public Class frmmain
     ''' </summary>
     Function stripedgecoupledsynwidth(ByVal mwicalc As Double) As Double
 
-        Dim rtn As Double
         Dim wo As Double
         Dim tempincrement As Double = 0
         Dim Zo As Double
@@ -585,9 +571,7 @@ Partial Public Class frmmain
 
         Dim k2 As Double = 0.05
         Dim cff As Double
-        Dim freq As Double
         Dim e As Double
-        Dim cond As Double
         Dim space As Double
         Dim b As Double
         Dim x As Double
@@ -640,15 +624,10 @@ Partial Public Class frmmain
     End Function
     Function stripbroadsidemwi() As Double
 
-        Dim Y As Double
-        Dim i As Double
-        Dim cf As Double
         Dim cff As Double
         Dim k As Double
         Dim k2 As Double
         Dim kp As Double
-        Dim e As Double
-        Dim ko As Double
         Dim B As Double
         Dim Zo As Double
         Dim Ze As Double
