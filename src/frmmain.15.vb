@@ -12,9 +12,9 @@ Partial Public Class frmmain
         Dim x As Double = 0
         Dim e As Double = 0
         Dim w As Double
-        Dim u As Double ' used to convert from inches to meters
+        Dim metresperinch As Double ' used to convert from inches to meters
         w = 0
-        u = 0.0254
+        metresperinch = 0.0254
         Try
             ' If parsing fails, the handler shows the message and the function returns 0.
             w = Double.Parse(txtwidth.Text)
@@ -40,8 +40,8 @@ Partial Public Class frmmain
             End If
 
             z = 60 / Sqrt(dk) * Log(4 * Bv / (PI * w * e))  ' computing the impedance
-            ' u turns Bv from inches into metres, so the loss is per metre.
-            acn = rs / (2 * PI * z * u * Bv) * (1 + Bv / (e * w) * (0.5 + 0.669 * x - 0.255 * (x ^ 2) + 1 / PI * Log(4 * PI / x)))
+            ' metresperinch turns Bv from inches into metres, so the loss is per metre.
+            acn = rs / (2 * PI * z * metresperinch * Bv) * (1 + Bv / (e * w) * (0.5 + 0.669 * x - 0.255 * (x ^ 2) + 1 / PI * Log(4 * PI / x)))
             Narrow = z
         Catch ex As Exception
             MessageBox.Show("An Error occured.  Please check entered values to be numbers only. " + ex.Message)
@@ -66,7 +66,7 @@ Partial Public Class frmmain
         e = 0
         Dim infin As Double = 1.708 * 10 ^ 38
         Dim U0 As Double = 376.73
-        Dim u As Double = 0.0254 ' used to convert inches to meters
+        Dim metresperinch As Double = 0.0254 ' used to convert inches to meters
         Try
             w = Double.Parse(txtwidth.Text)
 
@@ -89,7 +89,7 @@ Partial Public Class frmmain
 
             If lm > 1 Then
                 md = lm + 2 * w * lm ^ 2 / Bv + (1 + t / Bv) * lm ^ 2 / PI * Log((lm + 1) / (lm - 1))
-                acw = 4 * rs * dk * z * md / (u * Bv * U0 ^ 2)
+                acw = 4 * rs * dk * z * md / (metresperinch * Bv * U0 ^ 2)
             Else
                 ' The Log((lm+1)/(lm-1)) term needs lm > 1, so the loss is set very large instead.
                 acw = infin / 100

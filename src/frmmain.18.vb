@@ -504,10 +504,10 @@ Partial Public Class frmmain
     ''' </summary>
     Public Function Narrowsyn(ByVal AttenOpt As Integer, ByVal Bv As Double, ByVal rs As Double, ByVal w As Double) As Double
         'Narrow Strip Width Solution
-        Dim x, beta, kmnarrow As Double
+        Dim x, metresperinch, kmnarrow As Double
         x = 0
         kmnarrow = 0
-        beta = 0.0254
+        metresperinch = 0.0254
 
         Try
             x = t / w
@@ -524,7 +524,7 @@ Partial Public Class frmmain
             ' The log term falls as w grows, so impedance drops for wider strips. The synthesis
             ' loops rely on this direction.
             z = (60 / Math.Sqrt(dk)) * Math.Log(4 * Bv / (Math.PI * w * kmnarrow))
-            acn = rs / (2 * Math.PI * z * beta * Bv) * (1 + (Bv / (kmnarrow * w) * (1 / 2 + (0.669 * x) - _
+            acn = rs / (2 * Math.PI * z * metresperinch * Bv) * (1 + (Bv / (kmnarrow * w) * (1 / 2 + (0.669 * x) - _
                 (0.255 * (x ^ 2)) + (1 / (2 * Math.PI)) * Math.Log(2 * (2 * Math.PI) / x))))
 
             Return z
@@ -540,13 +540,13 @@ Partial Public Class frmmain
     ''' </summary>
     Public Function Widesyn(ByVal AttenOpt As Integer, ByVal Bv As Double, ByVal rs As Double, ByVal w As Double) As Double
         'Wide Strip Width Solution
-        Dim kstrip, taub, ZmaxStrip, r0, eta0, beta As Double
+        Dim kstrip, taub, ZmaxStrip, r0, eta0, metresperinch As Double
         taub = 0
         ZmaxStrip = 0
         kstrip = 0
         r0 = 1.708E+38
         eta0 = 376.73
-        beta = 0.0254          'meters to inche
+        metresperinch = 0.0254
         Try
             ' taub = Bv/(Bv - t). It is 1 when t is 0 and above 1 for positive t; for example, Bv
             ' 0.1 and t 0.01 give 1.111.
@@ -562,7 +562,7 @@ Partial Public Class frmmain
             'add thin wide strip conditions
             If taub > 1 Then
                 ZmaxStrip = taub + ((2 * w * (taub ^ 2)) / Bv) + ((1 + (t / Bv)) * (taub ^ 2) / Math.PI * Math.Log((taub + 1) / (taub - 1)))
-                acw = (4 * rs * dk * z * ZmaxStrip) / (beta * Bv * (eta0 ^ 2))
+                acw = (4 * rs * dk * z * ZmaxStrip) / (metresperinch * Bv * (eta0 ^ 2))
             Else
                 acw = r0 / 100
             End If
