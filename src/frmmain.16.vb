@@ -31,7 +31,7 @@ Partial Public Class frmmain
         Dim surf_conductivity As Double
         Dim regtrans As String
         Dim sumtblmin, sumtblmax, sumgraphhalf As Integer
-        Dim EE As System.IO.TextWriter
+        Dim txtwriter As System.IO.TextWriter
 
         Try
             'stripline parameters
@@ -551,9 +551,9 @@ Partial Public Class frmmain
 
                 ' The relative path resolves against the current working directory, and each
                 ' run replaces the previous file.
-                EE = New StreamWriter("./mwi2010.txt")
-                EE.WriteLine(summarycommatxt)
-                EE.Close()
+                txtwriter = New StreamWriter("./mwi2010.txt")
+                txtwriter.WriteLine(summarycommatxt)
+                txtwriter.Close()
 
                 MessageBox.Show("A temperary file has been created in the same directory as MWI-2010, named mwi2010.txt." + lfcr + "This file can be opened in Excel, as a comma delimited file and data separated into cells." + lfcr + lfcr + "In Excel, Open File, change file type to *.txt, click on mwi2010.txt and follow" + lfcr + "the prompts with delimited option to 'comma'.  Please save the new Excel file" + lfcr + "as a different name with an Excel .xls extension immediately, to avoid conflict if you need to " + lfcr + "generate another delimited text file", "File Created")
 
