@@ -27,7 +27,6 @@ Partial Public Class frmmain
         Dim x As Double = 0
         Dim compositedk As Double = 0
         Dim u As Double = 0
-        Dim Kc As Integer = 1
         Dim surf_conductivity As Double
         Dim regtrans As String
         Dim sumtblmin, sumtblmax, sumgraphhalf As Integer
