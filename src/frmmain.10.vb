@@ -7,7 +7,6 @@ Partial Public Class frmmain
 
         Dim d, es, h, m, n As Double
 
-        Const neper9 As Double = 8.685889638
         Dim a As Double
         Dim b As Double
         Dim r As Double

@@ -11,13 +11,11 @@ Partial Public Class frmmain
 
         Dim h As Double
         Dim b As New Double
-        Dim Zo, vel As New Double
         Dim a As New Double
 
         Dim Ar, Br, Sr As New Double
         Dim x As New Double
         
-        Dim cons As Long = 377 '''Impedance of free space in ohms
 
         Dim fn As New Double
       
@@ -94,7 +92,7 @@ Partial Public Class frmmain
         Dim h As Double
         Dim b As New Double
 
-        Dim x, cee, el, emad, err, q, vel, Zo As New Double
+        Dim cee, emad, err As New Double
         Dim a As New Double
         Dim xx As New Double
 
@@ -102,7 +100,6 @@ Partial Public Class frmmain
         Dim Br As New Double
         Dim Sr As New Double
 
-        Dim cons As Long = 377 '''Impedance of free space in ohms
 
         Dim fn As New Double
 
@@ -211,7 +208,6 @@ Partial Public Class frmmain
         Dim cd As New Double
 
         Dim rc2 As New Double
-        Dim rc2top, rc2bottom As New Double
         Try
 
 
@@ -624,7 +620,7 @@ Partial Public Class frmmain
     ''' u = 0 divides by zero.
     ''' </summary>
     Public Function Z01java(ByVal u As Double) As Double
-        Dim z01, f1, a, b As New Double
+        Dim z01, f1 As New Double
         Dim eta0 As Double = 376.73 '''not exact value, but the one java program uses for ETA0
         Try
 
@@ -641,8 +637,7 @@ Partial Public Class frmmain
     
 
     Public Function Eejava(ByVal u As Double, ByVal Er As Double) As Double
-        Dim EeEeEe, a, b As New Double
-        Dim EE As Double = Math.E ' exact value
+        Dim a, b As New Double
 
         Dim EE1 As Double
 
@@ -665,11 +660,10 @@ Partial Public Class frmmain
 
         Dim U As Double = 0
         Dim E As Double = dk
-        Dim E0 As Double, f0 As Double = 0
-        Dim P1, P2, P3, P4, P5, P6, P7 As Double
-        Dim P13, P5A, P5B, P5C, P5D, P10, P15, P9, X7, X10, X11, X12, X13, djava As Double
+        Dim f0 As Double = 0
+        Dim P2, P4, P5, P6 As Double
+        Dim P13, P10, P9, X12, X13, djava As Double
         Dim wJAVA As Double
-        Dim ee1, theta, kc, kd As New Double
         ' 8.685889638 is 20/ln(10), which converts nepers to dB. P5 is the same 376.73 used for
         ' eta0 in Z01java.
         P13 = 8.685889638
