@@ -639,12 +639,12 @@ Partial Public Class frmmain
     Public Function Eejava(ByVal u As Double, ByVal Er As Double) As Double
         Dim a, b As New Double
 
-        Dim EE1 As Double
+        Dim usquared As Double
 
         Try
-            EE1 = u * u
+            usquared = u * u
 
-            a = 1 + Math.Log(((EE1 ^ 2) + (EE1 / 2704)) / (EE1 * EE1 + 0.432)) / 49 + Math.Log(1 + (u / 18.1) ^ 3) / 18.7
+            a = 1 + Math.Log(((usquared ^ 2) + (usquared / 2704)) / (usquared * usquared + 0.432)) / 49 + Math.Log(1 + (u / 18.1) ^ 3) / 18.7
             ' exp(log(x)*0.053) is x^0.053, which needs Er > 0.9. Example: u = 1 and Er = 3.5 give
             ' an effective dk of about 2.60.
             b = 0.564 * Math.Exp(Math.Log((Er - 0.9) / (Er + 3)) * 0.053)
