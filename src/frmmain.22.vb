@@ -1,5 +1,4 @@
 Imports System.Math
-Imports System.Runtime.InteropServices
 
 Partial Public Class frmmain
     Inherits System.Windows.Forms.Form
