@@ -1,5 +1,3 @@
-Imports System.IO
-Imports System.Runtime.InteropServices
 Imports System.Math
 Partial Public Class frmmain
     Inherits System.Windows.Forms.Form

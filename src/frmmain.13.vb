@@ -1,8 +1,3 @@
-Imports System.ComponentModel '''For ToolTips
-Imports System.Drawing.Printing
-Imports System.IO
-Imports Microsoft.Win32
-
 Partial Public Class frmmain
     Inherits System.Windows.Forms.Form
 

@@ -1,4 +1,3 @@
-Imports System.Math
 Partial Public Class frmmain
     Inherits System.Windows.Forms.Form
 
