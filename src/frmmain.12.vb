@@ -250,7 +250,7 @@ Partial Public Class frmmain
         picstriplinecomposite2.Visible = False
 
     End Sub
-    Public Function eccbcpwsynwidth(ByVal blar As Double) As Double
+    Public Function eccbcpwsynwidth(ByVal mwicalc As Double) As Double
 'channel   000000000000   channel   000000000000
 '          0            0          0            0
 '          0            0          0            0
@@ -358,7 +358,7 @@ Partial Public Class frmmain
 
     End Function
 
-    Public Function eccbcpwsynspace(ByVal blar As Double) As Double
+    Public Function eccbcpwsynspace(ByVal mwicalc As Double) As Double
 'channel   000000000000   channel   000000000000
 '          0            0          0            0
 '          0            0          0            0
