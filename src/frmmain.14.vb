@@ -13,7 +13,7 @@ Partial Public Class frmmain
     Function microstripmwijava(ByVal mwicalc As Double) As Double
         'This performes the Mou Coplanar Function
 
-        Dim i09 As Integer 'loop variables
+        Dim i As Integer 'loop variables
 
         Dim lvi As System.Windows.Forms.ListViewItem
         Dim Z0 As Double
@@ -383,7 +383,7 @@ Partial Public Class frmmain
 
                 ReDim grapharray(upperedge - loweredge)
 
-                For i09 = loweredge To upperedge
+                For i = loweredge To upperedge
 
                     'Need to define these variables everytime in case the line length is show
                     t = Double.Parse(txtcopper.Text) 'conductor thickness, either in um or mils
@@ -404,7 +404,7 @@ Partial Public Class frmmain
                     '******************
                     'Microstrip Circuit Calculations
                     '*********************
-                    f = i09
+                    f = i
                     freq = f
                     er = dk
 
@@ -479,16 +479,16 @@ Partial Public Class frmmain
                         ' Str leaves a leading space for non-negative numbers. The padding shrinks
                         ' with the digit count (one, two or three digits) to keep the second
                         ' column aligned.
-                        If i09 < 10 Then
-                            summary = summary & "      " & Str(i09) & "                                         " & displaystring((i09 * RFdToverkW), 5) & lfcr
-                            summarycommatxt = summarycommatxt & Str(i09) & "," & displaystring((i09 * RFdToverkW), 5) & lfcr
+                        If i < 10 Then
+                            summary = summary & "      " & Str(i) & "                                         " & displaystring((i * RFdToverkW), 5) & lfcr
+                            summarycommatxt = summarycommatxt & Str(i) & "," & displaystring((i * RFdToverkW), 5) & lfcr
                         Else
-                            If i09 > 99 Then
-                                summary = summary & "      " & Str(i09) & "                                    " & displaystring((i09 * RFdToverkW), 5) & lfcr
-                                summarycommatxt = summarycommatxt & Str(i09) & "," & displaystring((i09 * RFdToverkW), 5) & lfcr
+                            If i > 99 Then
+                                summary = summary & "      " & Str(i) & "                                    " & displaystring((i * RFdToverkW), 5) & lfcr
+                                summarycommatxt = summarycommatxt & Str(i) & "," & displaystring((i * RFdToverkW), 5) & lfcr
                             Else
-                                summary = summary & "      " & Str(i09) & "                                       " & displaystring((i09 * RFdToverkW), 5) & lfcr
-                                summarycommatxt = summarycommatxt & Str(i09) & "," & displaystring((i09 * RFdToverkW), 5) & lfcr
+                                summary = summary & "      " & Str(i) & "                                       " & displaystring((i * RFdToverkW), 5) & lfcr
+                                summarycommatxt = summarycommatxt & Str(i) & "," & displaystring((i * RFdToverkW), 5) & lfcr
                             End If
 
                         End If
@@ -500,17 +500,17 @@ Partial Public Class frmmain
                         attenuationmwijava(u)
 
                         If optenglish.Checked Then
-                            If i09 < 10 Then
+                            If i < 10 Then
                                 If radiationloss Then
-                                    summary = summary & "  " & Str(i09) & "           " & displaystring(alphad, 6) & "                       " & displaystring(alphac, 6) & "                         " & displaystring(alpharmatched, 6) & "                " & displaystring((alpha + alpharmatched), 6) & lfcr
+                                    summary = summary & "  " & Str(i) & "           " & displaystring(alphad, 6) & "                       " & displaystring(alphac, 6) & "                         " & displaystring(alpharmatched, 6) & "                " & displaystring((alpha + alpharmatched), 6) & lfcr
                                 Else
-                                    summary = summary & "  " & Str(i09) & "           " & displaystring(alphad, 6) & "                       " & displaystring(alphac, 6) & "                         " & displaystring((alpha), 6) & lfcr
+                                    summary = summary & "  " & Str(i) & "           " & displaystring(alphad, 6) & "                       " & displaystring(alphac, 6) & "                         " & displaystring((alpha), 6) & lfcr
                                 End If
                             Else
                                 If radiationloss Then
-                                    summary = summary & Str(i09) & "           " & displaystring(alphad, 6) & "                       " & displaystring(alphac, 6) & "                         " & displaystring(alpharmatched, 6) & "                " & displaystring((alpha + alpharmatched), 6) & lfcr
+                                    summary = summary & Str(i) & "           " & displaystring(alphad, 6) & "                       " & displaystring(alphac, 6) & "                         " & displaystring(alpharmatched, 6) & "                " & displaystring((alpha + alpharmatched), 6) & lfcr
                                 Else
-                                    summary = summary & Str(i09) & "           " & displaystring(alphad, 6) & "                       " & displaystring(alphac, 6) & "                         " & displaystring((alpha), 6) & lfcr
+                                    summary = summary & Str(i) & "           " & displaystring(alphad, 6) & "                       " & displaystring(alphac, 6) & "                         " & displaystring((alpha), 6) & lfcr
                                 End If
 
                             End If
@@ -519,32 +519,32 @@ Partial Public Class frmmain
                                 ' The file rows hold the losses negated, so 0.05 dB/in is written
                                 ' as -0.05, while the on-screen table shows positive values. The
                                 ' total column is alpha plus alpharmatched.
-                                summarycommatxt = summarycommatxt & Str(i09) & "," & displaystring(alphad * -1, 6) & "," & displaystring(alphac * -1, 6) & "," & displaystring(alpharmatched * -1, 6) & "," & displaystring((alpha + alpharmatched) * -1, 6) & lfcr
+                                summarycommatxt = summarycommatxt & Str(i) & "," & displaystring(alphad * -1, 6) & "," & displaystring(alphac * -1, 6) & "," & displaystring(alpharmatched * -1, 6) & "," & displaystring((alpha + alpharmatched) * -1, 6) & lfcr
                             Else
-                                summarycommatxt = summarycommatxt & Str(i09) & "," & displaystring(alphad * -1, 6) & "," & displaystring(alphac * -1, 6) & "," & displaystring((alpha) * -1, 6) & lfcr
+                                summarycommatxt = summarycommatxt & Str(i) & "," & displaystring(alphad * -1, 6) & "," & displaystring(alphac * -1, 6) & "," & displaystring((alpha) * -1, 6) & lfcr
                             End If
 
                         Else
 
-                            If i09 < 10 Then
+                            If i < 10 Then
                                 If radiationloss Then
-                                    summary = summary & "  " & Str(i09) & "           " & displaystring(alphad * 39.37, 6) & "                       " & displaystring(alphac * 39.37, 6) & "                         " & displaystring(alpharmatched * 39.37, 6) & "                " & displaystring((alpha + alpharmatched) * 39.37, 6) & lfcr
+                                    summary = summary & "  " & Str(i) & "           " & displaystring(alphad * 39.37, 6) & "                       " & displaystring(alphac * 39.37, 6) & "                         " & displaystring(alpharmatched * 39.37, 6) & "                " & displaystring((alpha + alpharmatched) * 39.37, 6) & lfcr
                                 Else
-                                    summary = summary & "  " & Str(i09) & "           " & displaystring(alphad * 39.37, 6) & "                       " & displaystring(alphac * 39.37, 6) & "                         " & displaystring(alpha * 39.37, 6) & lfcr
+                                    summary = summary & "  " & Str(i) & "           " & displaystring(alphad * 39.37, 6) & "                       " & displaystring(alphac * 39.37, 6) & "                         " & displaystring(alpha * 39.37, 6) & lfcr
                                 End If
                             Else
                                 If radiationloss Then
-                                    summary = summary & Str(i09) & "           " & displaystring(alphad * 39.37, 6) & "                       " & displaystring(alphac * 39.37, 6) & "                         " & displaystring(alpharmatched * 39.37, 6) & "                " & displaystring((alpha + alpharmatched) * 39.37, 6) & lfcr
+                                    summary = summary & Str(i) & "           " & displaystring(alphad * 39.37, 6) & "                       " & displaystring(alphac * 39.37, 6) & "                         " & displaystring(alpharmatched * 39.37, 6) & "                " & displaystring((alpha + alpharmatched) * 39.37, 6) & lfcr
                                 Else
-                                    summary = summary & Str(i09) & "           " & displaystring(alphad * 39.37, 6) & "                       " & displaystring(alphac * 39.37, 6) & "                         " & displaystring((alpha) * 39.37, 6) & lfcr
+                                    summary = summary & Str(i) & "           " & displaystring(alphad * 39.37, 6) & "                       " & displaystring(alphac * 39.37, 6) & "                         " & displaystring((alpha) * 39.37, 6) & lfcr
                                 End If
 
                             End If
 
                             If radiationloss Then
-                                summarycommatxt = summarycommatxt & Str(i09) & "," & displaystring(alphad * -39.37, 6) & "," & displaystring(alphac * -39.37, 6) & "," & displaystring(alpharmatched * -39.37, 6) & "," & displaystring((alpha + alpharmatched) * -39.37, 6) & lfcr
+                                summarycommatxt = summarycommatxt & Str(i) & "," & displaystring(alphad * -39.37, 6) & "," & displaystring(alphac * -39.37, 6) & "," & displaystring(alpharmatched * -39.37, 6) & "," & displaystring((alpha + alpharmatched) * -39.37, 6) & lfcr
                             Else
-                                summarycommatxt = summarycommatxt & Str(i09) & "," & displaystring(alphad * -39.37, 6) & "," & displaystring(alphac * -39.37, 6) & "," & displaystring((alpha) * -39.37, 6) & lfcr
+                                summarycommatxt = summarycommatxt & Str(i) & "," & displaystring(alphad * -39.37, 6) & "," & displaystring(alphac * -39.37, 6) & "," & displaystring((alpha) * -39.37, 6) & lfcr
                             End If
 
                         End If
