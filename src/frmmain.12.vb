@@ -184,16 +184,16 @@ Partial Public Class frmmain
                 summary = summary & " Even Mode Effective Dielectric Constant = " & displaystring(dkeff, 6) & lfcr
                 summary = summary & " Odd Mode Effective Dielectric Constant = " & displaystring(dkeffodd, 6) & lfcr & lfcr
                 calc1 = c / Math.Sqrt(dkeff)
-                summary = summary & " Phase Velocity = " & CStr(calc1.ToString("e3")) & " meters/sec." & lfcr
+                summary = summary & " Phase Velocity = " & calc1.ToString("e3") & " meters/sec." & lfcr
                 If optenglish.Checked = True Then
                     summary = summary & " Wavelength in free space = " & displaystring(lamda0 * 39.37, 6) & " inches " & lfcr
                     summary = summary & " Wavelength on Transmission line = " & displaystring(lamda * 39.37, 6) & " inches " & lfcr
-                    summary = summary & " Skin Depth = " & CStr((delta * 39.37).ToString("e3")) & " inches" & lfcr & lfcr
+                    summary = summary & " Skin Depth = " & (delta * 39.37).ToString("e3") & " inches" & lfcr & lfcr
                 Else
 
                     summary = summary & " Wavelength in free space = " & displaystring(lamda0, 6) & " meters " & lfcr
                     summary = summary & " Wavelength on Transmission line = " & displaystring(lamda, 6) & " meters " & lfcr
-                    summary = summary & " Skin Depth = " & CStr(delta.ToString("e3")) & " meters" & lfcr & lfcr
+                    summary = summary & " Skin Depth = " & delta.ToString("e3") & " meters" & lfcr & lfcr
                 End If
 
                 summary = summary & " Wave Propagation supported:  Quassi-TEM, Hybrid TE, Hybrid TM" & lfcr
