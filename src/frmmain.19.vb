@@ -6,7 +6,7 @@ Partial Public Class frmmain
     ''' Steps the conductor width until the model impedance of the conductor-backed coplanar line
     ''' matches txtimpedance. Space, substrate thickness, copper and Dk stay fixed.
     ''' </summary>
-    Public Function cbcpwsynwidth(ByVal blar As Double) As Double
+    Public Function cbcpwsynwidth(ByVal mwicalc As Double) As Double
         Dim zeroz, potentialwidth, stepsize As Double
         potentialwidth = 0
         stepsize = 0
@@ -160,7 +160,7 @@ Partial Public Class frmmain
     ''' Steps the gap until the model impedance matches txtimpedance. Conductor width, substrate
     ''' thickness, copper and Dk stay fixed.
     ''' </summary>
-    Public Function cbcpwsynspace(ByVal blar As Double) As Double
+    Public Function cbcpwsynspace(ByVal mwicalc As Double) As Double
         Dim zeroz, stepsize, potentialspace As Double
         potentialspace = 0
         stepsize = 0
