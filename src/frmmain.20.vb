@@ -299,7 +299,7 @@ Partial Public Class frmmain
         Dim i, j, m, k1 As Integer          'for loop counters, matrix dimension indexes
         Dim k As Double                 'auxiliary variable in row reduction
         Dim y, ys, y1, ys1, w As Double         'auxillary variables to define upper and lower bounds of parallel plate
-        Dim sub_Renamed As Double              'intermediate variable used to compute value for charge density
+        Dim rowsum As Double              'intermediate variable used to compute value for charge density
         Dim w1 As Double               'width of each plate segment/subsection
 
         eo = 1.0E-09 / (36 * pi)                        'permitivity in vacuum
@@ -326,7 +326,7 @@ Partial Public Class frmmain
             y1 = 0      'initialize y1 value
             ys = 0      'initialize ys value
             ys1 = 0     'initialize ys1 value
-            sub_Renamed = 0
+            rowsum = 0
             q = 0
 
             ' Width and spacing are entered in cm and converted here to metres.
@@ -381,11 +381,11 @@ Partial Public Class frmmain
             x(m) = b(m) / a(m, m)
             If m <> 1 Then
                 For i = m - 1 To 1 Step -1
-                    sub_Renamed = 0
+                    rowsum = 0
                     For j = i + 1 To m
-                        sub_Renamed = sub_Renamed + a(i, j) * x(j)
+                        rowsum = rowsum + a(i, j) * x(j)
                     Next j
-                    x(i) = (b(i) - sub_Renamed) / a(i, i)
+                    x(i) = (b(i) - rowsum) / a(i, i)
                 Next i
             End If
 
