@@ -315,14 +315,8 @@ Partial Public Class frmmain
         Dim rho_overall_denominator As Double
         Dim rho_overall As Double
         Dim f_ghz As Double
-        Dim f_hz As Double
-        Dim ohms_per_meter As Double
         Dim pi As Double = 3.141592653589793
-        Dim epsilon_zero As Double = 1.0E-9 / (36 * pi)
-        Dim omega As Double
         Dim overallmetalfreq As Double
-        Dim skindepth_math As Double
-        Dim skindepth_mils As Double
         Dim overallmetalkhz As Boolean
 
         Try
@@ -546,8 +540,7 @@ Partial Public Class frmmain
     ''' Example: equal layers of Dk 3 and Dk 10 give 1 / (0.5/3 + 0.5/10) = 4.615.
     ''' </summary>
     Private Sub cmdcompositedk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcompositedk.Click
-        Dim k, k_denominator As Integer
-        Dim dk_temp, dk_overall_denominator, dk_overall As Double
+        Dim dk_overall_denominator, dk_overall As Double
 
         Try
             ' A layer is skipped only when its thickness text is exactly "0". "0.0" still counts,
@@ -621,8 +614,7 @@ Partial Public Class frmmain
     ''' The same series mix as the composite Dk, applied to the loss factor.
     ''' </summary>
     Private Sub cmdcalcdf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdcalcdf.Click
-        Dim k, k_denominator As Integer
-        Dim df_temp, df_overall_denominator, df_overall As Double
+        Dim df_overall_denominator, df_overall As Double
         Try
 
             If Not txtdfthk1.Text.Equals("0") Then

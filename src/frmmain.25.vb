@@ -441,7 +441,6 @@ Partial Public Class frmmain
 
         ' Translate the origin.
         e.Graphics.TranslateTransform(width_mm / 2, 4.4)
-        Dim pointsgraph(4999) As PointF
 
         'bits of hte array containing points to be graphed
 

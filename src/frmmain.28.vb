@@ -407,10 +407,6 @@ Partial Public Class frmmain
         Dim wavelengthdifference As Double = 0
         Dim compressheight As Double = 0
         Dim screenheight As Double = 0
-        Dim diehalfheight As Double = 0
-        Dim LamGeoArea As Double = 0
-        Dim k0 As Double = 0
-        Dim i As Integer = 1
         Try
 
 
