@@ -1,9 +1,5 @@
 Option Explicit On
-Imports System.Array
-Imports System
 Imports System.Math
-Imports System.Text.ASCIIEncoding
-Imports VB = Microsoft.VisualBasic
 Imports System.IO
 
 
