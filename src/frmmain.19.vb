@@ -306,11 +306,11 @@ Partial Public Class frmmain
         'leaded-solder - 6.98 * 10^6"
         Dim rho_copper As Double = 5.813 * 10 ^ 7
         Dim rho_silver As Double = 6.301 * 10 ^ 7
-        Dim rho_aluminum As Double = 4.52 * 10 ^ 7
+        Dim rho_gold As Double = 4.52 * 10 ^ 7
         Dim rho_nickel As Double = 1.5 * 10 ^ 7
-        Dim rho_gold As Double = 3.5 * 10 ^ 7
+        Dim rho_aluminum As Double = 3.5 * 10 ^ 7
         Dim rho_brass As Double = 1.5 * 10 ^ 7
-        Dim rho_tungsten As Double = 7 * 10 ^ 6
+        Dim rho_solder As Double = 7 * 10 ^ 6
         Dim rho_temp As Double
         Dim rho_overall_denominator As Double
         Dim rho_overall As Double
@@ -353,9 +353,9 @@ Partial Public Class frmmain
                     Case 3
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk1.Text)
                         If overallmetalkhz Then
-                            rho_overall = rho_overall + (CDbl(txtmetalthk1.Text) * 0.75 * rho_aluminum) + (CDbl(txtmetalthk1.Text) * 0.25 * rho_copper)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk1.Text) * 0.75 * rho_gold) + (CDbl(txtmetalthk1.Text) * 0.25 * rho_copper)
                         Else
-                            rho_overall = rho_overall + (CDbl(txtmetalthk1.Text) * rho_aluminum)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk1.Text) * rho_gold)
                         End If
                     Case 4
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk1.Text)
@@ -367,9 +367,9 @@ Partial Public Class frmmain
                     Case 5
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk1.Text)
                         If overallmetalkhz Then
-                            rho_overall = rho_overall + (CDbl(txtmetalthk1.Text) * 0.75 * rho_gold) + (CDbl(txtmetalthk1.Text) * 0.25 * rho_copper)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk1.Text) * 0.75 * rho_aluminum) + (CDbl(txtmetalthk1.Text) * 0.25 * rho_copper)
                         Else
-                            rho_overall = rho_overall + (CDbl(txtmetalthk1.Text) * rho_gold)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk1.Text) * rho_aluminum)
                         End If
                     Case 6
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk1.Text)
@@ -382,9 +382,9 @@ Partial Public Class frmmain
                     Case 7
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk1.Text)
                         If overallmetalkhz Then
-                            rho_overall = rho_overall + (CDbl(txtmetalthk1.Text) * 0.75 * rho_tungsten) + (CDbl(txtmetalthk1.Text) * 0.25 * rho_copper)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk1.Text) * 0.75 * rho_solder) + (CDbl(txtmetalthk1.Text) * 0.25 * rho_copper)
                         Else
-                            rho_overall = rho_overall + (CDbl(txtmetalthk1.Text) * rho_tungsten)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk1.Text) * rho_solder)
                         End If
                 End Select
 
@@ -407,9 +407,9 @@ Partial Public Class frmmain
                     Case 3
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk2.Text)
                         If overallmetalkhz Then
-                            rho_overall = rho_overall + (CDbl(txtmetalthk2.Text) * 0.75 * rho_aluminum) + (CDbl(txtmetalthk2.Text) * 0.25 * rho_copper)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk2.Text) * 0.75 * rho_gold) + (CDbl(txtmetalthk2.Text) * 0.25 * rho_copper)
                         Else
-                            rho_overall = rho_overall + (CDbl(txtmetalthk2.Text) * rho_aluminum)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk2.Text) * rho_gold)
                         End If
                     Case 4
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk2.Text)
@@ -421,9 +421,9 @@ Partial Public Class frmmain
                     Case 5
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk2.Text)
                         If overallmetalkhz Then
-                            rho_overall = rho_overall + (CDbl(txtmetalthk2.Text) * 0.75 * rho_gold) + (CDbl(txtmetalthk2.Text) * 0.25 * rho_copper)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk2.Text) * 0.75 * rho_aluminum) + (CDbl(txtmetalthk2.Text) * 0.25 * rho_copper)
                         Else
-                            rho_overall = rho_overall + (CDbl(txtmetalthk2.Text) * rho_gold)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk2.Text) * rho_aluminum)
                         End If
                     Case 6
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk2.Text)
@@ -435,9 +435,9 @@ Partial Public Class frmmain
                     Case 7
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk2.Text)
                         If overallmetalkhz Then
-                            rho_overall = rho_overall + (CDbl(txtmetalthk2.Text) * 0.75 * rho_tungsten) + (CDbl(txtmetalthk2.Text) * 0.25 * rho_copper)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk2.Text) * 0.75 * rho_solder) + (CDbl(txtmetalthk2.Text) * 0.25 * rho_copper)
                         Else
-                            rho_overall = rho_overall + (CDbl(txtmetalthk2.Text) * rho_tungsten)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk2.Text) * rho_solder)
                         End If
                 End Select
 
@@ -461,9 +461,9 @@ Partial Public Class frmmain
                     Case 3
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk3.Text)
                         If overallmetalkhz Then
-                            rho_overall = rho_overall + (CDbl(txtmetalthk3.Text) * 0.75 * rho_aluminum) + (CDbl(txtmetalthk3.Text) * 0.25 * rho_copper)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk3.Text) * 0.75 * rho_gold) + (CDbl(txtmetalthk3.Text) * 0.25 * rho_copper)
                         Else
-                            rho_overall = rho_overall + (CDbl(txtmetalthk3.Text) * rho_aluminum)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk3.Text) * rho_gold)
                         End If
                     Case 4
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk3.Text)
@@ -475,9 +475,9 @@ Partial Public Class frmmain
                     Case 5
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk3.Text)
                         If overallmetalkhz Then
-                            rho_overall = rho_overall + (CDbl(txtmetalthk3.Text) * 0.75 * rho_gold) + (CDbl(txtmetalthk3.Text) * 0.25 * rho_copper)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk3.Text) * 0.75 * rho_aluminum) + (CDbl(txtmetalthk3.Text) * 0.25 * rho_copper)
                         Else
-                            rho_overall = rho_overall + (CDbl(txtmetalthk3.Text) * rho_gold)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk3.Text) * rho_aluminum)
                         End If
                     Case 6
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk3.Text)
@@ -490,9 +490,9 @@ Partial Public Class frmmain
                     Case 7
                         rho_overall_denominator = rho_overall_denominator + CDbl(txtmetalthk3.Text)
                         If overallmetalkhz Then
-                            rho_overall = rho_overall + (CDbl(txtmetalthk3.Text) * 0.75 * rho_tungsten) + (CDbl(txtmetalthk3.Text) * 0.25 * rho_copper)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk3.Text) * 0.75 * rho_solder) + (CDbl(txtmetalthk3.Text) * 0.25 * rho_copper)
                         Else
-                            rho_overall = rho_overall + (CDbl(txtmetalthk3.Text) * rho_tungsten)
+                            rho_overall = rho_overall + (CDbl(txtmetalthk3.Text) * rho_solder)
                         End If
                 End Select
 
