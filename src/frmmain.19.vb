@@ -315,7 +315,6 @@ Partial Public Class frmmain
         Dim rho_overall_denominator As Double
         Dim rho_overall As Double
         Dim f_ghz As Double
-        Dim pi As Double = 3.141592653589793
         Dim overallmetalfreq As Double
         Dim overallmetalkhz As Boolean
 

@@ -169,7 +169,6 @@ Partial Public Class frmmain
         Dim s As Double
         Dim q As Double
         Dim k As Double
-        Dim pi As Double
         Dim LNo As Double
         Dim Bno As Double
         Dim Nep As Double
@@ -187,7 +186,6 @@ Partial Public Class frmmain
         Dim Maald As Double
         Dim Phaald As Double
 
-        pi = 3.141592653589793
         ' 1e-9/(36*pi) is the usual approximation of the vacuum permittivity, about 8.842e-12 F/m.
         eo = 1.0E-09 / (36 * pi)    'permitivity in vacuum
         dk = 47                     'dielectric constant
