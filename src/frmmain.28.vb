@@ -271,7 +271,7 @@ Partial Public Class frmmain
         Dim LengthPerDegree As Double
         Dim phase2inchstr, phase6inchstr As String
         Dim phaseanglein As Double
-        Dim pi, approxmatepermittivity As Double
+        Dim dkaverage, approxmatepermittivity As Double
         Dim cp As Double
         ' Each file is closed before the next is opened, so a missing one leaves none open.
         phase2inchstr = Reader.ReadToEnd
@@ -298,7 +298,7 @@ Partial Public Class frmmain
         lambdadifference = 0
         Phasedelta = Double.Parse(txtstripphasedk.Text)
         phase2inch = 0.001
-        pi = 0
+        dkaverage = 0
         phaseanglein = 0
         istart = CInt(Double.Parse(txtstripphasestart.Text))
         iend = CInt(Double.Parse(txtstripphaseend.Text))
@@ -361,14 +361,14 @@ Partial Public Class frmmain
             ' itself is not written.
             For i = istart To (iend - 1)
                 loopsafetystop = 0
-                pi = pi + phaselengthdkresults(i)
+                dkaverage = dkaverage + phaselengthdkresults(i)
                 output = output + "          " + displaystring(freqphaselengthdk(i) / 1000000000.0, 3) + "                        " + displaystring(phaselengthdkresults(i).ToString, 5) + lfcr
                 outputphaselengthsolve = outputphaselengthsolve + displaystring(freqphaselengthdk(i) / 1000000000.0, 3) + "," + displaystring(phaselengthdkresults(i).ToString, 5) + lfcr
             Next
 
 
-            pi = pi / (iend - istart) ' average value of phase per frequency for calculated permittivity
-            output = output + displaystring(pi, 5)
+            dkaverage = dkaverage / (iend - istart) ' average value of phase per frequency for calculated permittivity
+            output = output + displaystring(dkaverage, 5)
             txtstripphaseoutput.Text = output
             ' Overwritten on every run, one "GHz,Dk" line per row for spreadsheet import.
             Dim MyWritePhaseLength As TextWriter = New StreamWriter("./mwi2010phaselengthdk.txt")
