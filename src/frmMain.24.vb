@@ -217,11 +217,9 @@ Partial Public Class frmmain
     ''' Double.
     ''' </summary>
     Function stripcoupledoffset() As Double
-        Dim w, f, t As Double       'Dependent Variables
+        Dim w, f As Double       'Dependent Variables
         Dim essi, deltae, deltao, zer, zor, zodd, zeven, n, k As Double
         Dim wden, wocalc, bo As Double
-        Dim wp As Double
-        Dim i As Integer
         n = 0.0
         essi = 0.0
         f = 0.0
@@ -236,9 +234,6 @@ Partial Public Class frmmain
         k = 0.0
         w = 0.0
         bo = 0.0
-        t = 0.0
-        wp = 0.0
-        i = 0
 
         Try
 
@@ -248,8 +243,6 @@ Partial Public Class frmmain
             d = Double.Parse(cbosubstratethickness.Text)
             f = d * 2 + w
 
-            t = 0.015
-            wp = 0.03
 
             ' summary is a form-wide field; it is reset here so text from an earlier run is not
             ' carried along.
