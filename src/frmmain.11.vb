@@ -14,8 +14,6 @@ Partial Public Class frmmain
             Dim g As New graphicscircle
 
             Dim MyItem As graphicsitem
-            Dim idx As Integer
-            idx = 1
 
             Dim temp As Double
 
