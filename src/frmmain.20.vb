@@ -430,8 +430,6 @@ Partial Public Class frmmain
         Dim RL As Double
         Dim PhasegNet As Double
         Dim LenN As Double
-        Dim Nshn As Double
-        Dim Nsho As Double
         Dim Nmdn As Double
         Dim MDo As Double
         Dim ArgZm As Double
@@ -470,8 +468,6 @@ Partial Public Class frmmain
             ZS = 0
             Nso = 0
             zp = 0
-            Nshn = 0
-            Nsho = 0
             motorl = 0
             argz = 0
             Nsm = 0

@@ -11,12 +11,12 @@ Partial Public Class frmmain
         Dim foundstartpoint, delta, lsignal As Double
         Dim counter2 As Integer
         Dim reader2inch As IO.TextReader = New IO.StreamReader("./2inchphase.prn")
-        Dim dataslength, countdates As Integer
-        Dim phase0, lengthdiff, localdelta As Double
+        Dim dataslength As Integer
+        Dim phase0, lengthdiff As Double
         Dim summary, summarycommatxt As String
         Dim calc, c As Double
         Dim counter As Integer
-        Dim phaselengthdkcalc, phase2 As Double
+        Dim phaselengthdkcalc As Double
         Dim text2inch, text6inch As String
         ' Each file is closed before the next is opened, so a missing one leaves none open.
         text2inch = reader2inch.ReadToEnd()
@@ -46,7 +46,6 @@ Partial Public Class frmmain
         lines2inch = text2inch.Split(CChar(lfcr))
         lines6inch = text6inch.Split(CChar(lfcr))
         dataslength = lines2inch.Length
-        countdates = 0
         summary = ""
         lengthdiff = 0
         c = 299792458.0
@@ -55,13 +54,11 @@ Partial Public Class frmmain
         lsignal = Double.Parse(txtphaselengthdk.Text)
         delta = 0.001
         phaselengthdkcalc = 0
-        phase2 = 0
         ' Start and end are inclusive indices into the parsed data rows, counted from 0 after the
         ' two skipped header lines. They must satisfy start <= end < row count.
         counter = CInt(Double.Parse(txtphaselengthdkstartpoint.Text))
         counter2 = CInt(Double.Parse(txtphaselengthdkendpoint.Text))
         summarycommatxt = ""
-        localdelta = 0
         summary = "Freq (GHz)      Measured Effective Dk       Calculated Dk" & lfcr
         lengthdiff = Double.Parse(txtphaselengthcondlengthdiff.Text)
         ' Converts the length difference from inches to metres to match c in m/s. Example: 4 in /
@@ -127,7 +124,6 @@ Partial Public Class frmmain
                     phaselengthdk2inch(counter2b) = tempphaselengthdk(counter2b)
                 Next
 
-                localdelta = 0
                 ' Resets the scratch list to the same length before the 6-inch pass. Each index is
                 ' written before the next one reads it.
                 tempphaselengthdk.Clear()

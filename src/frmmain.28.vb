@@ -262,16 +262,14 @@ Partial Public Class frmmain
         Dim Reader As TextReader = New StreamReader("./2inchphase.prn")
         Dim phasearray2inch As String()
         Dim phasearray6inch As String()
-        Dim numberofphasevalues, pcnt, i As Integer
+        Dim numberofphasevalues, i As Integer
         Dim lambdadifference, deltalambda, deltalenght As Double
-        Dim phase2inch As Double
         Dim output, outputphaselengthsolve As String
         Dim Phasedelta As Double
         Dim iend, istart As Integer
         Dim LengthPerDegree As Double
         Dim phase2inchstr, phase6inchstr As String
-        Dim phaseanglein As Double
-        Dim dkaverage, approxmatepermittivity As Double
+        Dim dkaverage As Double
         Dim cp As Double
         ' Each file is closed before the next is opened, so a missing one leaves none open.
         phase2inchstr = Reader.ReadToEnd
@@ -290,21 +288,17 @@ Partial Public Class frmmain
         phasearray2inch = phase2inchstr.Split(New Char() {lfcr})
         phasearray6inch = phase6inchstr.Split(New Char() {lfcr})
         numberofphasevalues = phasearray2inch.Length
-        pcnt = 0
         output = ""
         deltalenght = 0
         cp = 299792458 'speed of light
         deltalambda = 0
         lambdadifference = 0
         Phasedelta = Double.Parse(txtstripphasedk.Text)
-        phase2inch = 0.001
         dkaverage = 0
-        phaseanglein = 0
         istart = CInt(Double.Parse(txtstripphasestart.Text))
         iend = CInt(Double.Parse(txtstripphaseend.Text))
         outputphaselengthsolve = ""
         LengthPerDegree = 0
-        approxmatepermittivity = 0
         If optstriplinephaselength.Checked = True Then 'radiobutton for striplines
             output = "Solving per Phaselength, Phase Angle and Physical length difference" + lfcr
             output = output + "Freq (GHz)      Calculated Dk" + lfcr
