@@ -412,10 +412,8 @@ Partial Public Class frmmain
     Private Sub lsvmaterial_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lsvmaterial.SelectedIndexChanged
         Dim SearchResult As Integer
         Dim i As Integer
-        Dim k As Integer
         Dim pointinrelationtoform As Point
         Dim textholder As Double
-        Dim calculatedvalue As Double
 
         Dim roofthickness As Double
         Dim roofcopper As String
@@ -423,10 +421,8 @@ Partial Public Class frmmain
 
         'i setup (we need to set it to the first flex value that is
         'larger)
-        k = 0
         roofthickness = 0
         roofcopper = ""
-        calculatedvalue = 0
 
         Try
             If optenglish.Checked = True Then

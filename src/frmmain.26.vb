@@ -18,7 +18,7 @@ Partial Public Class frmmain
         '---------
         '   Unit Change Section
         '---------
-        Dim valleng, valsub, qq As Integer
+        Dim valleng, valsub As Integer
         Dim s3 As Integer
         Dim valcon, copp, wi, le, tempy, tempthksub, rwi, tempythirds As Double
         Dim valend As Integer
@@ -38,7 +38,6 @@ Partial Public Class frmmain
 
 
             valcon = 0
-            qq = 0
             ' All values are parsed while the text boxes still hold the old units. A bad entry
             ' jumps to the Catch, and there is no rollback: anything already relabelled stays
             ' changed.
