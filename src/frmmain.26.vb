@@ -1,10 +1,4 @@
-Imports System.IO
 Imports System.Math
-Imports System.Drawing.Bitmap
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Printing
-Imports System.Threading.Thread
-Imports System.Net.Sockets
 
 Partial Public Class frmmain
     Inherits System.Windows.Forms.Form
