@@ -157,8 +157,6 @@ Partial Public Class frmmain
     Public Function ellipticfunction(ByVal k As Double, ByVal n As Integer) As Double
         Dim i As Integer
         Dim returnvalue As Double
-        Dim pi As Double
-        pi = Math.PI
         i = 0
         returnvalue = 0
         Try
