@@ -410,7 +410,7 @@ Partial Public Class frmmain
         Dim SearchResult As Integer
         Dim i As Integer
         Dim pointinrelationtoform As Point
-        Dim textholder As Double
+        Dim thicknessmm As Double
 
         Dim roofthickness As Double
         Dim roofcopper As String
@@ -471,8 +471,8 @@ Partial Public Class frmmain
                                 Else
                                     ' Metric view shows thickness/39.37*1000, so 0.010 becomes
                                     ' 0.254.
-                                    textholder = (materiallist(SearchResult).thickness(i) / 39.37) * 1000
-                                    cbosubstratethickness.Items.Add(displaystring(textholder, 5))
+                                    thicknessmm = (materiallist(SearchResult).thickness(i) / 39.37) * 1000
+                                    cbosubstratethickness.Items.Add(displaystring(thicknessmm, 5))
                                 End If
                             End If
                         Next
