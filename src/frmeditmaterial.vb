@@ -98,10 +98,9 @@ Public Class frmeditmaterial
                     txt14.Text = ""
                     txt15.Text = ""
                     txt16.Text = ""
-                    i = 0
                     For i = 0 To materiallist(j).thickness.Length - 1
                         ' A thickness of zero marks an unused slot, so its box stays blank.
-                        If materiallist(j).thickness(i) <> 0 And materiallist(j).thickness(i) <> 0 Then
+                        If materiallist(j).thickness(i) <> 0 Then
                             If i = 0 Then
                                 txt0.Text = Str(materiallist(j).thickness(i))
                             ElseIf i = 1 Then
