@@ -657,7 +657,7 @@ Partial Public Class frmmain
         Dim E As Double = dk
         Dim f0 As Double = 0
         Dim P2, P4, P5, P6 As Double
-        Dim P13, P10, P9, X12, X13, djava As Double
+        Dim P13, P10, P9, X12, X13, dJAVA As Double
         Dim wJAVA As Double
         ' 8.685889638 is 20/ln(10), which converts nepers to dB. P5 is the same 376.73 used for
         ' eta0 in Z01java.
