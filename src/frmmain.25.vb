@@ -600,7 +600,6 @@ Partial Public Class frmmain
     ''' </summary>
     Private Sub cmdmicroring_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdmicroring.Click
         Dim eeff As Double = 0
-        Dim dummy As Double = 0
         Dim radius As Double = 0
         Dim nodeno As Integer = 0
         Dim resonatormodeii As Double = 0
@@ -610,7 +609,6 @@ Partial Public Class frmmain
 
             'Calculate effective dielectric constant of microstrip 
             eeff = microstrip_wheeler(Double.Parse(Me.txtmicroringdk.Text), Double.Parse(Me.txtmicroringcopperthickness.Text), Double.Parse(Me.txtmicroringthickness.Text), Double.Parse(Me.txtmicroringwidth.Text))
-            dummy = dkeff
             'circumferance 
             radius = Double.Parse(Me.txtmicroringradius.Text)
             ' The entered radius is in inches. A radius of 0 gives infinite frequencies, not an
@@ -620,7 +618,7 @@ Partial Public Class frmmain
             resonatoroutput = ""
 
             For nodeno = 1 To 10
-                resonatormodeii = nodeno * c / (2 * Math.PI * radius * Math.Sqrt(dummy))
+                resonatormodeii = nodeno * c / (2 * Math.PI * radius * Math.Sqrt(dkeff))
                 resonatormodeii = resonatormodeii / 10 ^ 9
                 resonatoroutput = resonatoroutput & "Node " & Str(nodeno) & ":  " & displaystring(resonatormodeii, 8) & lfcr
             Next
@@ -646,7 +644,6 @@ Partial Public Class frmmain
         Dim rrresonatorcopper As Double = 0
         Dim nodeno As Integer = 0
         Dim eeff As Double = 0
-        Dim dummy As Double = 0
         Dim tresonatorsub As Double = 0
         Dim resonatoroutput As String = ""
 
@@ -667,11 +664,10 @@ Partial Public Class frmmain
 
                 'Calculate effective dielectric constant of microstrip 
                 eeff = microstrip_wheeler(dkresonatorsub, rrresonatorcopper, tresonatorsub, resonatorwidth)
-                dummy = dkeff
 
                 'resonant frequencies for microstrip
                 For nodeno = 1 To 10
-                    resonatormodeii = c * nodeno / (2 * resonatorlength * Math.Sqrt(dummy))
+                    resonatormodeii = c * nodeno / (2 * resonatorlength * Math.Sqrt(dkeff))
                     resonatormodeii = resonatormodeii / 10 ^ 9
                     resonatoroutput = resonatoroutput & "Node " & Str(nodeno) & ":  " & displaystring(resonatormodeii, 5) & lfcr
                 Next
