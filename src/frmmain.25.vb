@@ -641,7 +641,7 @@ Partial Public Class frmmain
         Dim resonatorwidth As Double = 0
         Dim resonatorlength As Double = 0
         Dim dkresonatorsub As Double = 0
-        Dim rrresonatorcopper As Double = 0
+        Dim resonatorcopper As Double = 0
         Dim nodeno As Integer = 0
         Dim eeff As Double = 0
         Dim tresonatorsub As Double = 0
@@ -659,11 +659,11 @@ Partial Public Class frmmain
                 resonatorlength = Double.Parse(Me.txtresonatorlength.Text)
                 resonatorlength = resonatorlength / 39.37 'convert inches to meters
                 dkresonatorsub = Double.Parse(Me.txtresonatordk.Text)
-                rrresonatorcopper = Double.Parse(Me.txtresonatorcopper.Text)
+                resonatorcopper = Double.Parse(Me.txtresonatorcopper.Text)
                 tresonatorsub = Double.Parse(Me.txtresonatorh.Text)
 
                 'Calculate effective dielectric constant of microstrip 
-                eeff = microstrip_wheeler(dkresonatorsub, rrresonatorcopper, tresonatorsub, resonatorwidth)
+                eeff = microstrip_wheeler(dkresonatorsub, resonatorcopper, tresonatorsub, resonatorwidth)
 
                 'resonant frequencies for microstrip
                 For nodeno = 1 To 10
