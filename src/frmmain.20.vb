@@ -428,7 +428,7 @@ Partial Public Class frmmain
         Dim motorl As Double
         Dim XL As Double
         Dim RL As Double
-        Dim PhasegNet As Double
+        Dim VSWR As Double
         Dim LenN As Double
         Dim Nmdn As Double
         Dim MDo As Double
@@ -481,7 +481,7 @@ Partial Public Class frmmain
             ny1 = 0
             lflplusdiff2 = 0
             summary = ""
-            PhasegNet = 0
+            VSWR = 0
             ny = 0
             nz = 0
             ArgZm = 0
@@ -515,9 +515,9 @@ Partial Public Class frmmain
             reflectioncoefficent(ZS, Nso, zp, capd, ArgY, ZLN, LenN, motorl, Nsm, argz, ZL)
             ' This has the VSWR form (1 + |G|)/(1 - |G|). A quarter-wave section at a voltage
             ' minimum needs Z0/sqrt(S), and one at a maximum needs Z0*sqrt(S).
-            PhasegNet = (1 + capd) / (1 - capd)
+            VSWR = (1 + capd) / (1 - capd)
             ND = 0.25 * ((ArgY / Math.PI) + 1)
-            ZQ = Z0 / Math.Sqrt(PhasegNet)
+            ZQ = Z0 / Math.Sqrt(VSWR)
             ' Positions repeat every half wavelength, so ND is kept in [0, 0.5). For example, 0.6
             ' becomes 0.1.
             If (ND >= 0.5) Then
@@ -527,7 +527,7 @@ Partial Public Class frmmain
 
             'This section outlines the calculations for single stub tuning matching
             ND = ND + 0.25
-            ZQ = Z0 * Math.Sqrt(PhasegNet)
+            ZQ = Z0 * Math.Sqrt(VSWR)
             If (ND >= 0.5) Then
                 ND = ND - 0.5
             End If
